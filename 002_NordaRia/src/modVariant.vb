@@ -4,6 +4,7 @@ Module modVariant
     Public Const MAX_BUFFER As Integer = 1024
     Public DB_FILE As String = String.Format("{0}\Patrol.mdb", My.Application.Info.DirectoryPath)
     Public Const DB_PWD As String = "YOUR_DB_PASSWORD"
+    Public Const DB_PASSWORD As String = DB_PWD
     Public DB_FILE_NAME As String = "Patrol.mdb"
     Public DB_FILE_BLANK As String = String.Format("{0}\Patrol_Blank.mdb", My.Application.Info.DirectoryPath)
     Public APPLICATIONRESET As Boolean = False
