@@ -159,7 +159,7 @@ Public Class VersionUpdate
                         iCount += 1
                         lStatus3.Text = String.Format("{0} / {1}", iCount, sFiles.Length)
                         Application.DoEvents()
-                        Dim sFileName As String = sFile.Substring(sFile.LastIndexOf("\") + 1)
+                        Dim sFileName As String = System.IO.Path.GetFileName(sFile)
                         If sFileName <> sZipFileName Then
                             Try
                                 Dim sTargetFile As String = String.Format("{0}\{1}", sApplicationDirectoryPath, sFileName)

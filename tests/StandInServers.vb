@@ -1,0 +1,47 @@
+''' <summary>
+''' Starts the stand-in servers (stubs/servers.sh, which also adds the hosts line) on a temporary
+''' folder for the tests of the "Servers" collection, and stops them afterwards.
+''' </summary>
+Public Class StandInServers
+    Implements IDisposable
+    Public ReadOnly szRunPath As String = Path.Combine(Path.GetTempPath(), "nordaria-run-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly szScript As String
+
+    Public Sub New()
+        Dim szRoot As String = AppDomain.CurrentDomain.BaseDirectory
+        While Not File.Exists(Path.Combine(szRoot, "NordaRia.slnx"))
+            szRoot = Path.GetDirectoryName(szRoot.TrimEnd("/"c))
+        End While
+        szScript = Path.Combine(szRoot, "stubs", "servers.sh")
+        Run("start " & szRunPath)
+    End Sub
+
+    Private Sub Run(ByVal szArgs As String)
+        Using p As Process = Process.Start(New ProcessStartInfo("bash", szScript & " " & szArgs) With {.UseShellExecute = False})
+            p.WaitForExit()
+            If p.ExitCode <> 0 Then Throw New Exception("servers.sh " & szArgs & " failed")
+        End Using
+    End Sub
+
+    ''' <summary>Closes the message boxes that open while it runs (MsgBox blocks a test).</summary>
+    Public Shared Function CloseMessageBoxes() As Timer
+        Dim pTimer As New Timer With {.Interval = 200}
+        AddHandler pTimer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                        If f.GetType().Name.Contains("MessageBox") Then f.Close()
+                                    Next
+                                End Sub
+        pTimer.Start()
+        Return pTimer
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Run("stop")
+        Directory.Delete(szRunPath, True)
+    End Sub
+End Class
+
+<CollectionDefinition("Servers")>
+Public Class ServersCollection
+    Implements ICollectionFixture(Of StandInServers)
+End Class
