@@ -575,7 +575,7 @@ Public Class f메인화면
 
             ElseIf szTitle = "순찰기록검색" Then
 
-                Dim form순찰기록조회 As f순찰기록조회 = New f순찰기록조회
+                Dim form순찰기록조회 As f순찰보고서 = New f순찰보고서
                 form순찰기록조회.Title = szTitle
                 form순찰기록조회.FormBorderStyle = FormBorderStyle.None
                 form순찰기록조회.BackColor = Color.White
@@ -1103,7 +1103,7 @@ Public Class f메인화면
     End Sub
 
     ''' <summary>
-    ''' Clears SYSTEM_UPDATE back to '0' on the start after it was set. Load sets it before
+    ''' Shows the update notice and clears SYSTEM_UPDATE back to '0' on the start after it was set. Load sets it before
     ''' restarting, and the 20180118.001 step inserts it as '1'.
     ''' </summary>
     Private Sub CheckUpdate()
@@ -1112,6 +1112,7 @@ Public Class f메인화면
         szSQL = "SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'SYSTEM_UPDATE'"
         Dim nTemp As Integer = Val(pDb.GetDataValue(szSQL) & "")
         If nTemp = 1 Then
+            f업데이트안내.ShowDialog()
             szSQL = "UPDATE TBCONFIG SET CONFIGVALUE = '0' WHERE CONFIGID = 'SYSTEM_UPDATE'"
             pDb.ExecuteSQL(szSQL)
         End If
