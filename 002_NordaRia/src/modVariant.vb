@@ -66,6 +66,8 @@ Module modVariant
                 nReportID = defReportID.기기별순찰보고서
             Case "기간별 순찰보고서"
                 nReportID = defReportID.기간별순찰보고서
+            Case "일자별 미순찰보고서"
+                nReportID = defReportID.일자별미순찰보고서
             Case "기간별 미순찰보고서"
                 nReportID = defReportID.기간별미순찰보고서
             Case "기간별 이상상황 순찰보고서"
