@@ -8,8 +8,8 @@ Imports CLibrary
 Module modParamSQL
     Private Function NewCommand(ByVal conn As OleDbConnection, ByVal szSQL As String, ByVal arrValue() As Object) As OleDbCommand
         Dim cmd As New OleDbCommand(szSQL, conn)
-        For Each pValue As Object In arrValue
-            cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, pValue)
+        For i As Integer = 0 To arrValue.Length - 1
+            cmd.Parameters.AddWithValue("@p" & i, arrValue(i))
         Next
         Return cmd
     End Function

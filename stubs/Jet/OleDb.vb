@@ -93,6 +93,10 @@ Namespace Global.System.Data.OleDb
             Return dt.Rows(0)(0)
         End Function
 
+        Public Function ExecuteReader() As IDataReader
+            Return ExecuteTable().CreateDataReader()
+        End Function
+
         ''' <summary>Runs the statement and returns its rows (none for a statement that returns no rows).</summary>
         Friend Function ExecuteTable() As DataTable
             Dim dt As New DataTable()
