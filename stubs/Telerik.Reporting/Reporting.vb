@@ -28,7 +28,7 @@ Namespace Telerik.Reporting
         Public Property Format As String = ""
         Public Property CanGrow As Boolean = True
 
-        ''' <summary>A fixed text, "=Fields.X" (column X of pRow), "=RowNumber()"; other expressions give "".</summary>
+        ''' <summary>A fixed text, "=Fields.X" (column X of pRow, on one line), "=RowNumber()"; other expressions give "".</summary>
         Friend Function Render(ByVal pRow As DataRow, ByVal nRow As Integer) As String
             Dim szValue As String = Value & ""
             If Not szValue.StartsWith("=") Then Return szValue
@@ -41,8 +41,7 @@ Namespace Telerik.Reporting
                 pValue = pRow(szField)
             End If
             If pValue Is Nothing OrElse IsDBNull(pValue) Then Return ""
-            If Format = "" Then Return pValue.ToString()
-            Return String.Format(Format, pValue)
+            Return If(Format = "", pValue.ToString(), String.Format(Format, pValue)).Replace(vbCrLf, " ").Replace(vbLf, " ")
         End Function
     End Class
 
@@ -174,20 +173,15 @@ Namespace Telerik.Reporting
         Private Shared Function SectionLines(ByVal pSection As ReportItemBase, ByVal pRow As DataRow, ByVal nRow As Integer) As List(Of String)
             Dim pCells As New List(Of Tuple(Of Double, Double, String))
             Collect(pSection.Items, 0, 0, pRow, nRow, pCells)
-            Dim pLines As New List(Of String)
-            Dim dLineY As Double = Double.MinValue
-            For Each pCell In pCells.OrderBy(Function(p) p.Item1).ThenBy(Function(p) p.Item2)
-                If pCell.Item1 - dLineY > 0.25 Then
-                    pLines.Add(pCell.Item3)
-                    dLineY = pCell.Item1
-                Else
-                    pLines(pLines.Count - 1) &= " | " & pCell.Item3
-                End If
+            Dim pLines As New List(Of List(Of Tuple(Of Double, Double, String)))
+            For Each pCell In pCells.OrderBy(Function(p) p.Item1)
+                If pLines.Count = 0 OrElse pCell.Item1 - pLines.Last()(0).Item1 > 0.25 Then pLines.Add(New List(Of Tuple(Of Double, Double, String)))
+                pLines.Last().Add(pCell)
             Next
-            Return pLines
+            Return pLines.Select(Function(p) String.Join(" | ", p.OrderBy(Function(c) c.Item2).Select(Function(c) c.Item3))).ToList()
         End Function
 
-        ''' <summary>Adds (y, x, text) in cm for every shown, non-empty text box; a table's cells go by row and column.</summary>
+        ''' <summary>Adds (y, x, text) in cm for every shown text box (in the detail, pRow set, empty ones too); a table's cells go by row and column.</summary>
         Private Shared Sub Collect(ByVal pItems As IEnumerable(Of ReportItemBase), ByVal dX As Double, ByVal dY As Double,
                                    ByVal pRow As DataRow, ByVal nRow As Integer, ByVal pCells As List(Of Tuple(Of Double, Double, String)))
             For Each pItem In pItems.Where(Function(p) p.Shown)
@@ -195,7 +189,7 @@ Namespace Telerik.Reporting
                 Dim dItemY As Double = dY + pItem.Location.Y.InCm()
                 If TypeOf pItem Is TextBox Then
                     Dim szText As String = DirectCast(pItem, TextBox).Render(pRow, nRow)
-                    If szText <> "" Then pCells.Add(Tuple.Create(dItemY, dItemX, szText))
+                    If szText <> "" Or pRow IsNot Nothing Then pCells.Add(Tuple.Create(dItemY, dItemX, szText))
                 ElseIf TypeOf pItem Is Table Then
                     Dim pBody As TableBody = DirectCast(pItem, Table).Body
                     For Each nBodyRow In pBody.Cells.Select(Function(p) p.Item1).Distinct().OrderBy(Function(n) n)
