@@ -6,7 +6,7 @@ Public Class FormsTests
     ''' Runs pAction while a timer answers every message box with pAnswer (their texts are returned)
     ''' and hands each other modal form, once, to pOnDialog, posted so that it runs in the form's own loop.
     ''' </summary>
-    Private Shared Function Dialogs(ByVal pAnswer As DialogResult, ByVal pAction As Action, Optional ByVal pOnDialog As Action(Of Form) = Nothing) As List(Of String)
+    Friend Shared Function Dialogs(ByVal pAnswer As DialogResult, ByVal pAction As Action, Optional ByVal pOnDialog As Action(Of Form) = Nothing) As List(Of String)
         Dim szTexts As New List(Of String), pSeen As New HashSet(Of Form)
         Dim pTimer As New Timer With {.Interval = 50}
         AddHandler pTimer.Tick,
@@ -29,11 +29,11 @@ Public Class FormsTests
         Return szTexts
     End Function
 
-    Private Shared Sub Grant(ByVal bSave As Boolean, ByVal bDelete As Boolean)
+    Friend Shared Sub Grant(ByVal bSave As Boolean, ByVal bDelete As Boolean)
         pUserGrant = New modVariant.UserGrant With {.Grant_Search = True, .Grant_Print = True, .Grant_Save = bSave, .Grant_Delete = bDelete}
     End Sub
 
-    Private Shared Function Scalar(ByVal szSQL As String) As String
+    Friend Shared Function Scalar(ByVal szSQL As String) As String
         Return New CLibrary.MSACCESS(DB_FILE, "").GetDataValue(szSQL) & ""
     End Function
 

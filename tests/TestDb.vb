@@ -23,4 +23,11 @@ Public Module TestDb
             Assert.True(pDb.ExecuteSQL(szOne), szOne)
         Next
     End Sub
+
+    ''' <summary>Brings DB_FILE up to date through f메인화면's own DatabaseUpdate (the form is made, not shown).</summary>
+    Public Sub Migrate()
+        Using f As New f메인화면
+            f.GetType().GetMethod("DatabaseUpdate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, Nothing)
+        End Using
+    End Sub
 End Module
