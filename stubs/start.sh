@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Starts NordaRia with its stand-ins: the servers (servers.sh, folders under run/ or $NORDARIA_RUN),
-# the Explorer stand-in (stubs/bin) on PATH, MONO_IOMAP=all, and xvfb-run -a where there is no
+# the Explorer stand-in (stubs/explorer) on PATH, MONO_IOMAP=all, and xvfb-run -a where there is no
 # display. Builds first when the program is missing; stops the servers when the program exits.
 set -eu
 ROOT="$(cd "$(dirname "$0")/.." && pwd)"
@@ -10,5 +10,5 @@ EXE="$ROOT/002_NordaRia/src/bin/Debug/net48/NordaRia.exe"
 "$ROOT/stubs/servers.sh" start "$RUN"
 trap '"$ROOT/stubs/servers.sh" stop' EXIT
 trap 'exit 130' INT TERM
-export PATH="$ROOT/stubs/bin:$PATH" MONO_IOMAP=all EXPLORER_LOG="$RUN/explorer.log"
+export PATH="$ROOT/stubs/explorer:$PATH" MONO_IOMAP=all EXPLORER_LOG="$RUN/explorer.log"
 if [ -n "${DISPLAY:-}" ]; then mono "$EXE" "$@"; else xvfb-run -a mono "$EXE" "$@"; fi
