@@ -9,10 +9,6 @@ Public Class LoginAdTests
         pServers = servers
     End Sub
 
-    Private Shared Function Find(ByVal pForm As Form, ByVal szName As String) As Control
-        Return pForm.Controls.Find(szName, True)(0)
-    End Function
-
     Private Shared Function Config(ByVal szID As String) As String
         Return New CLibrary.MSACCESS(modVariant.DB_FILE, "").GetDataValue(String.Format("SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = '{0}'", szID)) & ""
     End Function
@@ -20,11 +16,10 @@ Public Class LoginAdTests
     <Fact>
     Public Sub AdsShowAndTodaysChoiceIsStored()
         NewDb()
-        ' tbConfig as the main window's DatabaseUpdate makes it before the login.
-        Exec("CREATE TABLE tbConfig (ConfigID TEXT(50), ConfigValue TEXT(50), CONSTRAINT TBCONFIG_PK PRIMARY KEY (ConfigID))")
+        Migrate()
         Dim szAdPath As String = Path.Combine(pServers.szRunPath, "ads", "AD", "NorlerelPatrol")
         For Each szKind As String In {"L", "P"}
-            File.WriteAllText(Path.Combine(szAdPath, "ADImage" & szKind & ".txt"), "TIME=2026010109000" & szKind.Length & " URL : http://www.example.com/" & szKind)
+            File.WriteAllText(Path.Combine(szAdPath, "ADImage" & szKind & ".txt"), "TIME=20260101090001 URL : http://www.example.com/" & szKind)
             Using bm As New Bitmap(40, 20)
                 bm.Save(Path.Combine(szAdPath, "ADImage" & szKind & ".png"), Imaging.ImageFormat.Png)
             End Using
@@ -36,21 +31,20 @@ Public Class LoginAdTests
             While Not Application.OpenForms.OfType(Of fADPopup).Any() And Now < tEnd
                 Application.DoEvents()
             End While
-            Assert.True(Find(pLogin, "ADPanel").Visible)
-            Assert.NotNull(CType(Find(pLogin, "ADImage"), PictureBox).Image)
-
-            CType(Find(pLogin, "ADShowToday"), CheckBox).Checked = True
-            Find(pLogin, "PasswordTextBox").Text = "1234"
-            CType(Find(pLogin, "btnConfirm"), Button).PerformClick()
+            Assert.True(pLogin.ADPanel.Visible)
+            Assert.NotNull(pLogin.ADImage.Image)
+            pLogin.ADShowToday.Checked = True
+            pLogin.PasswordTextBox.Text = "1234"
+            pLogin.btnConfirm.PerformClick()
             Assert.Equal(DialogResult.OK, pLogin.DialogResult)
         End Using
         Assert.Equal("20260101090001", Config("ADTIMEL"))
         Assert.Equal(Now.ToString("yyyyMMdd"), Config("ADTIMELC"))
 
         Dim pPopup As fADPopup = Application.OpenForms.OfType(Of fADPopup).Single()
-        CType(Find(pPopup, "ADShowToday"), CheckBox).Checked = True
+        pPopup.ADShowToday.Checked = True
+        Assert.True(pPopup.IsDisposed)
         Assert.Equal("20260101090001", Config("ADTIMEP"))
         Assert.Equal(Now.ToString("yyyyMMdd"), Config("ADTIMEPC"))
-        Assert.True(pPopup.IsDisposed)
     End Sub
 End Class

@@ -23,18 +23,6 @@ Public Class StandInServers
         End Using
     End Sub
 
-    ''' <summary>Closes the message boxes that open while it runs (MsgBox blocks a test).</summary>
-    Public Shared Function CloseMessageBoxes() As Timer
-        Dim pTimer As New Timer With {.Interval = 200}
-        AddHandler pTimer.Tick, Sub()
-                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                        If f.GetType().Name.Contains("MessageBox") Then f.Close()
-                                    Next
-                                End Sub
-        pTimer.Start()
-        Return pTimer
-    End Function
-
     Public Sub Dispose() Implements IDisposable.Dispose
         Run("stop")
         Directory.Delete(szRunPath, True)
