@@ -10,7 +10,7 @@ Public Class LoginAdTests
     End Sub
 
     Private Shared Function Config(ByVal szID As String) As String
-        Return New CLibrary.MSACCESS(modVariant.DB_FILE, "").GetDataValue(String.Format("SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = '{0}'", szID)) & ""
+        Return FormsTests.Scalar(String.Format("SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = '{0}'", szID))
     End Function
 
     <Fact>

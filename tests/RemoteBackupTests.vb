@@ -1,0 +1,54 @@
+Imports System.Reflection
+Imports NordaRia
+
+<Collection("Servers")>
+Public Class RemoteBackupTests
+    Private ReadOnly pServers As StandInServers
+
+    Public Sub New(ByVal servers As StandInServers)
+        pServers = servers
+    End Sub
+
+    Private Function RunFile(ParamArray arrPath() As String) As String
+        Return Path.Combine({pServers.szRunPath}.Concat(arrPath).ToArray())
+    End Function
+
+    ''' <summary>Exit with the remote backup agreed: the site is registered, backed up over FTP and reported.</summary>
+    <Fact>
+    Public Sub ExitRegistersUploadsAndReports()
+        NewDb()
+        Migrate()
+        Exec("INSERT INTO tbConfig (ConfigID, ConfigValue) VALUES ('NORLEREL_BACKUP_SITEID', '0')",
+             "INSERT INTO tbConfig (ConfigID, ConfigValue) VALUES ('NORLEREL_BACKUP_RUN', '1')")
+        Using f As New f메인화면
+            FormsTests.Dialogs(DialogResult.Yes,
+                Sub()
+                    Dim nFlags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+                    f.GetType().GetMethod("Form1_FormClosing", nFlags).Invoke(f, {f, New FormClosingEventArgs(CloseReason.UserClosing, False)})
+                    f.GetType().GetMethod("f메인화면_FormClosed", nFlags).Invoke(f, {f, New FormClosedEventArgs(CloseReason.UserClosing)})
+                End Sub)
+        End Using
+
+        Dim szSiteID As String = FormsTests.Scalar("SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'NORLEREL_BACKUP_SITEID'")
+        Assert.True(File.Exists(RunFile("backup", "sites", szSiteID & ".txt")))
+        Assert.Single(Directory.GetFiles(RunFile("ftp", Val(szSiteID).ToString("0000000000")), "*.zip"))
+        Dim szBackup As String = File.ReadAllText(Directory.GetFiles(RunFile("backup", "backups")).Single())
+        Assert.StartsWith(String.Format("SiteID={0};FileName=", szSiteID), szBackup)
+        Assert.Contains(vbLf & "Done=", szBackup)
+        Assert.Contains(String.Format(";SiteID={0};", szSiteID), File.ReadAllText(RunFile("backup", "reports.txt")))
+    End Sub
+
+    ''' <summary>A site the service does not know fails 가입확인 and uploads nothing.</summary>
+    <Fact>
+    Public Sub UnknownSiteUploadsNothing()
+        NewDb()
+        Migrate()
+        Exec("INSERT INTO tbConfig (ConfigID, ConfigValue) VALUES ('NORLEREL_BACKUP_SITEID', '99')")
+        Using f As New f데이터서버백업
+            FormsTests.Dialogs(DialogResult.OK, Sub() f.ShowDialog())
+        End Using
+        Assert.Matches("\b99 \S+ -> Status=0", File.ReadAllText(RunFile("logs", "backup.log")))
+        Assert.False(Directory.Exists(RunFile("ftp", "0000000099")))
+        Assert.DoesNotContain(Directory.GetFiles(RunFile("backup", "backups")), Function(s) File.ReadAllText(s).StartsWith("SiteID=99;"))
+    End Sub
+End Class
