@@ -43,6 +43,11 @@ case "${1:-}" in
   start)
     RUN="$(mkdir -p "$2" && cd "$2" && pwd)"
     stop
+    for port in 20002 "$FTP_PORT" 80 81; do
+      if (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null; then
+        echo "servers.sh: port $port is taken by a program this script did not start" >&2; exit 1
+      fi
+    done
     grep -qxF "$HOSTS" /etc/hosts || echo "$HOSTS" >> /etc/hosts
     mkdir -p "$RUN"/{logs,backup,ftp,updates/update/NorlerelPatrol_M2_1_0,ads/AD/NorlerelPatrol}
     EXE="$ROOT/stubs/BackupServer/bin/Debug/net48/BackupServer.exe"

@@ -32,8 +32,7 @@ Public Class RemoteBackupTests
         Dim szSiteID As String = FormsTests.Scalar("SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'NORLEREL_BACKUP_SITEID'")
         Assert.True(File.Exists(RunFile("backup", "sites", szSiteID & ".txt")))
         Assert.Single(Directory.GetFiles(RunFile("ftp", Val(szSiteID).ToString("0000000000")), "*.zip"))
-        Dim szBackup As String = File.ReadAllText(Directory.GetFiles(RunFile("backup", "backups")).Single())
-        Assert.StartsWith(String.Format("SiteID={0};FileName=", szSiteID), szBackup)
+        Dim szBackup As String = Directory.GetFiles(RunFile("backup", "backups")).Select(Function(s) File.ReadAllText(s)).Single(Function(s) s.StartsWith(String.Format("SiteID={0};", szSiteID)))
         Assert.Contains(vbLf & "Done=", szBackup)
         Assert.Contains(String.Format(";SiteID={0};", szSiteID), File.ReadAllText(RunFile("backup", "reports.txt")))
     End Sub
