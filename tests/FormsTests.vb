@@ -2,33 +2,6 @@ Imports System.Reflection
 Imports NordaRia
 
 Public Class FormsTests
-    ''' <summary>
-    ''' Runs pAction while a timer answers every message box with pAnswer (their texts are returned)
-    ''' and hands each other modal form, once, to pOnDialog, posted so that it runs in the form's own loop.
-    ''' </summary>
-    Private Shared Function Dialogs(ByVal pAnswer As DialogResult, ByVal pAction As Action, Optional ByVal pOnDialog As Action(Of Form) = Nothing) As List(Of String)
-        Dim szTexts As New List(Of String), pSeen As New HashSet(Of Form)
-        Dim pTimer As New Timer With {.Interval = 50}
-        AddHandler pTimer.Tick,
-            Sub()
-                For Each pForm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                    If pForm.GetType().Name = "MessageBoxForm" Then
-                        If pSeen.Add(pForm) Then szTexts.Add(CStr(pForm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(pForm)))
-                        pForm.DialogResult = pAnswer
-                    ElseIf pForm.Modal AndAlso pOnDialog IsNot Nothing AndAlso pSeen.Add(pForm) Then
-                        pForm.BeginInvoke(Sub() pOnDialog(pForm))
-                    End If
-                Next
-            End Sub
-        pTimer.Start()
-        Try
-            pAction()
-        Finally
-            pTimer.Dispose()
-        End Try
-        Return szTexts
-    End Function
-
     Private Shared Sub Grant(ByVal bSave As Boolean, ByVal bDelete As Boolean)
         pUserGrant = New modVariant.UserGrant With {.Grant_Search = True, .Grant_Print = True, .Grant_Save = bSave, .Grant_Delete = bDelete}
     End Sub
@@ -144,26 +117,23 @@ Public Class FormsTests
         End Using
     End Sub
 
-    ''' <summary>A print from 순찰보고서 shows the report in f출력미리보기's viewer.</summary>
+    ''' <summary>A print from 순찰기록검색 shows the report in f출력미리보기's viewer, titled as 종합 순찰보고서 (REPORTTITLE_004).</summary>
     <Fact>
     Public Sub PrintPreviewShowsTheReport()
         NewDb()
+        UpdateDb()
         Grant(True, True)
-        Exec("ALTER TABLE TBRCVDATA ADD COLUMN PatrolSeq INTEGER",
-             "INSERT INTO TBRCVDATA (RCV_DT, RCV_TM, CRD_NB, CRD_RDR, RDR_NM, EMP_NM) VALUES ('20240305', '093000', 'P1', '001', '정문', '홍길동')")
-        Dim szShown As String = ""
-        Using f As New f순찰보고서 With {.Title = "기간별 순찰보고서"}
+        Exec("INSERT INTO TBRCVDATA (RCV_DT, RCV_TM, CRD_NB, CRD_RDR, RDR_NM, EMP_NM) VALUES ('20240305', '093000', 'P1', '001', '정문', '홍길동')",
+             "INSERT INTO TBCONFIG (CONFIGID, CONFIGVALUE) VALUES ('REPORTTITLE_004', '종합 점검표')")
+        Dim szShown As String
+        Using f As New f순찰보고서 With {.Title = "순찰기록검색"}
             f.Show()
             f.DateTimePicker1.Value = #3/5/2024#
             f.DateTimePicker2.Value = #3/5/2024#
-            f.DateTimePicker4.Value = #1/1/2015 11:59:59 PM#
             f.btnSearch.PerformClick()
-            Dialogs(DialogResult.OK, AddressOf f.btnPrint.PerformClick,
-                    Sub(pPreview As f출력미리보기)
-                        szShown = pPreview.ReportViewer1.Text
-                        pPreview.Close()
-                    End Sub)
+            szShown = PrintText(f.btnPrint)
         End Using
+        Assert.Contains("종합 점검표", szShown)
         Assert.Contains("정문", szShown)
         Assert.Contains("홍길동", szShown)
     End Sub

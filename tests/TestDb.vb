@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 Imports NordaRia
 
 ' The tests share the program's globals (DB_FILE, CONFIG_FILE, READER_NAME ...), so they run one at a time.
@@ -22,5 +23,50 @@ Public Module TestDb
         For Each szOne As String In szSQL
             Assert.True(pDb.ExecuteSQL(szOne), szOne)
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Runs pAction while a timer answers every message box with pAnswer (their texts are returned)
+    ''' and hands each other modal form, once, to pOnDialog, posted so that it runs in the form's own loop.
+    ''' </summary>
+    Public Function Dialogs(ByVal pAnswer As DialogResult, ByVal pAction As Action, Optional ByVal pOnDialog As Action(Of Form) = Nothing) As List(Of String)
+        Dim szTexts As New List(Of String), pSeen As New HashSet(Of Form)
+        Dim pTimer As New Timer With {.Interval = 50}
+        AddHandler pTimer.Tick,
+            Sub()
+                For Each pForm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                    If pForm.GetType().Name = "MessageBoxForm" Then
+                        If pSeen.Add(pForm) Then szTexts.Add(CStr(pForm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(pForm)))
+                        pForm.DialogResult = pAnswer
+                    ElseIf pForm.Modal AndAlso pOnDialog IsNot Nothing AndAlso pSeen.Add(pForm) Then
+                        pForm.BeginInvoke(Sub() pOnDialog(pForm))
+                    End If
+                Next
+            End Sub
+        pTimer.Start()
+        Try
+            pAction()
+        Finally
+            pTimer.Dispose()
+        End Try
+        Return szTexts
+    End Function
+
+    ''' <summary>Clicks pButton and returns the text of the print preview it opens (closed at once); "" when none opens.</summary>
+    Public Function PrintText(ByVal pButton As Button) As String
+        Dim szShown As String = ""
+        Dialogs(DialogResult.OK, AddressOf pButton.PerformClick,
+                Sub(pPreview As f출력미리보기)
+                    szShown = pPreview.ReportViewer1.Text
+                    pPreview.Close()
+                End Sub)
+        Return szShown
+    End Function
+
+    ''' <summary>Runs f메인화면's DatabaseUpdate on DB_FILE, as the first start does (tbConfig and its rows, PatrolSeq, PT_NO, DeviceID, tbPatrolSchedule ...).</summary>
+    Public Sub UpdateDb()
+        Using f As New f메인화면
+            f.GetType().GetMethod("DatabaseUpdate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+        End Using
     End Sub
 End Module

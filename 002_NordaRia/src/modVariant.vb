@@ -54,7 +54,7 @@ Module modVariant
                 nReportID = defReportID.순찰자등록정보
             Case "순찰지점 등록 정보"
                 nReportID = defReportID.순찰지점등록정보
-            Case "순찰보고서"
+            Case "순찰보고서", "순찰기록검색"
                 nReportID = defReportID.순찰보고서
             Case "회차별 순찰보고서"
                 nReportID = defReportID.회차별순찰보고서
