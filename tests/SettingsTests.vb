@@ -6,7 +6,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub ReportSettingsAreSavedAndReadBack()
         NewDb()
-        Migrate()
+        UpdateDb()
         FormsTests.Grant(True, False)
         Using f As New f보고서설정
             f.Show()
@@ -21,7 +21,7 @@ Public Class SettingsTests
             f.dtpEnd2.Value = #1/1/2015 2:59:59 AM#
             f.RadioButton2.Checked = True
             f.tbRptTitle4.Text = "야간 순찰보고서"
-            Assert.Equal({"설정이 저장되었습니다."}, FormsTests.Dialogs(DialogResult.OK, AddressOf f.btnSave.PerformClick))
+            Assert.Equal({"설정이 저장되었습니다."}, Dialogs(DialogResult.OK, AddressOf f.btnSave.PerformClick))
         End Using
         Assert.Equal(1, GetSchedule("2024-03-05 01:30:00"))
         Assert.Equal(0, GetSchedule("2024-03-05 12:00:00"))
@@ -51,15 +51,15 @@ Public Class SettingsTests
             f.TextBox2.Text = "홍길동"
             f.TextBox3.Text = "1"
             f.TextBox4.Text = "2"
-            Assert.Equal({"비밀번호가 일치하지 않습니다."}, FormsTests.Dialogs(DialogResult.OK, AddressOf f.btnSave.PerformClick))
+            Assert.Equal({"비밀번호가 일치하지 않습니다."}, Dialogs(DialogResult.OK, AddressOf f.btnSave.PerformClick))
             f.TextBox4.Text = "1"
-            Assert.Empty(FormsTests.Dialogs(DialogResult.OK, AddressOf f.btnSave.PerformClick))
+            Assert.Empty(Dialogs(DialogResult.OK, AddressOf f.btnSave.PerformClick))
             Assert.Equal("야간", f.DataGridView1.CurrentRow.Cells("운영자아이디").Value)
             Assert.Equal("홍길동|1|Y|Y||", FormsTests.Scalar("SELECT NAME & '|' & PW & '|' & PWR1 & '|' & PWR2 & '|' & PWR3 & '|' & PWR4 FROM TBUSERID WHERE USERID = '야간'"))
-            Assert.Equal({"선택하신 운영자를 삭제하시겠습니까?"}, FormsTests.Dialogs(DialogResult.Yes, AddressOf f.btnDelete.PerformClick))
+            Assert.Equal({"선택하신 운영자를 삭제하시겠습니까?"}, Dialogs(DialogResult.Yes, AddressOf f.btnDelete.PerformClick))
             Assert.Equal(3, f.DataGridView1.Rows.Count)
             f.TextBox1.Text = "최고관리자"
-            Assert.Equal({"삭제할 수 없는 아이디 입니다."}, FormsTests.Dialogs(DialogResult.Yes, AddressOf f.btnDelete.PerformClick))
+            Assert.Equal({"삭제할 수 없는 아이디 입니다."}, Dialogs(DialogResult.Yes, AddressOf f.btnDelete.PerformClick))
         End Using
         Assert.Equal("3", FormsTests.Scalar("SELECT COUNT(*) FROM TBUSERID"))
     End Sub
@@ -75,10 +75,10 @@ Public Class SettingsTests
             f.Show()
             Assert.Equal(szOld, f.tbDBFile.Text)
             f.tbDBFile.Text = Path.Combine(szDir, "None.mdb")
-            Assert.Equal({"입력하신 DB 파일은 존재하지 않습니다."}, FormsTests.Dialogs(DialogResult.OK, AddressOf f.btnSave.PerformClick))
+            Assert.Equal({"입력하신 DB 파일은 존재하지 않습니다."}, Dialogs(DialogResult.OK, AddressOf f.btnSave.PerformClick))
             Assert.Equal(szOld, DB_FILE)
             f.tbDBFile.Text = szOther
-            Assert.Empty(FormsTests.Dialogs(DialogResult.OK, AddressOf f.btnSave.PerformClick))
+            Assert.Empty(Dialogs(DialogResult.OK, AddressOf f.btnSave.PerformClick))
         End Using
         Assert.Equal(szOther, DB_FILE)
         Assert.Equal(szOther, GetConfigValue("DATABASE", "FILE"))
@@ -98,12 +98,12 @@ Public Class SettingsTests
         Try
             Using f As New f데이터백업
                 f.Show()
-                Assert.Equal({"백업이 완료되었습니다."}, FormsTests.Dialogs(DialogResult.OK, AddressOf f.btnBackup.PerformClick))
+                Assert.Equal({"백업이 완료되었습니다."}, Dialogs(DialogResult.OK, AddressOf f.btnBackup.PerformClick))
                 Dim szName As String = f.DataGridView1.CurrentRow.Cells(0).Value
                 Assert.Matches("^Patrol_\d{12}\.mdb$", szName)
 
                 Using fMain As New f메인화면
-                    Dim szTexts = FormsTests.Dialogs(DialogResult.OK, AddressOf fMain.데이터복구ToolStripMenuItem.PerformClick,
+                    Dim szTexts = Dialogs(DialogResult.OK, AddressOf fMain.데이터복구ToolStripMenuItem.PerformClick,
                                           Sub(pRestore As f데이터복구)
                                               pRestore.DataGridView1.CurrentCell = pRestore.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(0).Value = szName).Cells(0)
                                               pRestore.btnRestore.PerformClick()
@@ -116,7 +116,7 @@ Public Class SettingsTests
                 Assert.Equal("old", File.ReadAllText(Directory.GetFiles(szApp, "Patrol_*.mdb").Single(Function(s) Not s.EndsWith("Blank.mdb"))))
 
                 Assert.Equal({String.Format("선택하신 백업파일 [ {0} ]을 삭제하시겠습니까?", szName), "백업파일을 삭제하였습니다."},
-                             FormsTests.Dialogs(DialogResult.Yes, AddressOf f.btnDelete.PerformClick))
+                             Dialogs(DialogResult.Yes, AddressOf f.btnDelete.PerformClick))
                 Assert.False(File.Exists(Path.Combine(szBackupDir, szName)))
                 Assert.Equal(0, f.DataGridView1.Rows.Count)
             End Using
