@@ -11,14 +11,15 @@ Namespace PresentationControls
         Public Event CheckBoxCheckedChanged As EventHandler
 
         Private m_pCheckBoxItems As New CheckBoxComboBoxItemList()
-        Private m_pPanel As New FlowLayoutPanel() With {.FlowDirection = FlowDirection.TopDown, .WrapContents = False, .AutoSize = True}
-        Private m_pDropDown As New ToolStripDropDown()
+        Private m_pPanel As New FlowLayoutPanel() With {.FlowDirection = FlowDirection.TopDown, .WrapContents = False, .AutoSize = True, .BorderStyle = BorderStyle.FixedSingle}
+        Private m_pDropDown As New Form() With {.FormBorderStyle = FormBorderStyle.None, .ShowInTaskbar = False, .StartPosition = FormStartPosition.Manual, .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
 
         Public Property CheckBoxProperties As New CheckBoxProperties()
         Public Property DisplayMemberSingleItem As String = ""
 
         Public Sub New()
-            m_pDropDown.Items.Add(New ToolStripControlHost(m_pPanel))
+            m_pDropDown.Controls.Add(m_pPanel)
+            AddHandler m_pDropDown.Deactivate, Sub() m_pDropDown.Hide()
             Items.Add(New CheckBoxComboBoxSummary(Me))
             SelectedIndex = 0
         End Sub
@@ -71,7 +72,8 @@ Namespace PresentationControls
                 m_pPanel.Controls.Add(pList(i))
             Next
             m_pPanel.MinimumSize = New Size(Width, 0)
-            m_pDropDown.Show(Me, New Point(0, Height))
+            m_pDropDown.Location = PointToScreen(New Point(0, Height))
+            m_pDropDown.Show(FindForm())
         End Sub
     End Class
 

@@ -104,8 +104,9 @@ Namespace SmartXLS
     End Class
 
     ''' <summary>Parts left unset (Nothing) leave the cells as they are. FontSize is in twentieths
-    ''' of a point; alignments 1 left/top... as in setRangeStyle; Pattern 1 is a solid fill of
-    ''' PatternFG (an ARGB value); CustomFormat is a number format such as "@".</summary>
+    ''' of a point; HorizontalAlignment 1 left, 2 center, 3 right; VerticalAlignment 0 top,
+    ''' 1 center, 2 bottom; Pattern 1 is a solid fill of PatternFG (an ARGB value); CustomFormat
+    ''' is a number format such as "@".</summary>
     Public Class RangeStyle
         Public FontName As String
         Public FontBold As Boolean?
