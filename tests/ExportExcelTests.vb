@@ -1,9 +1,9 @@
 Imports OfficeOpenXml
 
 Public Class ExportExcelTests
-    ''' <summary>Drives the form as a user does: unticks NAME, presses Export, gives the save
-    ''' dialog a temporary file and closes the message box, all from a timer. Mono ignores the
-    ''' form's own Close while it is disabled, so the timer closes it when the export is over.</summary>
+    ''' <summary>Drives the form as a user does: unticks NAME, presses Export and gives the save
+    ''' dialog a temporary file. Mono ignores the form's own Close while it is disabled, so the
+    ''' test closes it after the export.</summary>
     <Fact>
     Public Sub ExportWritesTheSheetAndKeepsTheColumnChoice()
         Dim szTitle As String = "시험보고서" & Guid.NewGuid().ToString("N").Substring(0, 8)
@@ -18,28 +18,17 @@ Public Class ExportExcelTests
 
         Dim frm As New frmExportExcel()
         frm.ExportToString(szTitle, szCondition, pGrid)
-        Dim bClicked As Boolean = False
-        Dim pTimer As New Timer() With {.Interval = 200}
-        AddHandler pTimer.Tick,
-            Sub()
-                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If f Is frm Then
-                        If bClicked AndAlso f.Enabled AndAlso Application.OpenForms.Count = 1 Then f.Close()
-                        If bClicked OrElse Not f.Visible Then Continue For
-                        bClicked = True
-                        CType(f.Controls.Find("FlowLayoutPanel1", True)(0).Controls(1), CheckBox).Checked = False
-                        f.BeginInvoke(New MethodInvoker(AddressOf CType(f.Controls.Find("btnExport", True)(0), Button).PerformClick))
-                    ElseIf f.Controls.OfType(Of ComboBox).Any(Function(c) c.Text = szTitle) Then
-                        f.Controls.OfType(Of ComboBox).First(Function(c) c.Text = szTitle).Text = szFile
-                        f.BeginInvoke(New MethodInvoker(AddressOf f.AcceptButton.PerformClick))
+        Dialogs(DialogResult.OK, Sub() frm.ShowDialog(),
+                Sub(pForm As Form)
+                    If pForm Is frm Then
+                        CType(frm.Controls.Find("FlowLayoutPanel1", True)(0).Controls(1), CheckBox).Checked = False
+                        CType(frm.Controls.Find("btnExport", True)(0), Button).PerformClick()
+                        frm.Close()
                     Else
-                        f.Close()
+                        pForm.Controls.OfType(Of ComboBox).First(Function(c) c.Text = szTitle).Text = szFile
+                        pForm.AcceptButton.PerformClick()
                     End If
-                Next
-            End Sub
-        pTimer.Start()
-        frm.ShowDialog()
-        pTimer.Stop()
+                End Sub)
 
         Using pPackage As New ExcelPackage(New FileInfo(szFile))
             Dim pSheet = pPackage.Workbook.Worksheets(1)
