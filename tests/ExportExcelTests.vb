@@ -2,8 +2,7 @@ Imports OfficeOpenXml
 
 Public Class ExportExcelTests
     ''' <summary>Drives the form as a user does: unticks NAME, presses Export and gives the save
-    ''' dialog a temporary file. Mono ignores the form's own Close while it is disabled, so the
-    ''' test closes it after the export.</summary>
+    ''' dialog a temporary file; the form closes itself after the export.</summary>
     <Fact>
     Public Sub ExportWritesTheSheetAndKeepsTheColumnChoice()
         Dim szTitle As String = "시험보고서" & Guid.NewGuid().ToString("N").Substring(0, 8)
@@ -16,13 +15,14 @@ Public Class ExportExcelTests
         pGrid.Rows.Add("002", "나", "7")
         Dim szCondition(,) As String = {{"순찰기간 :", "2026-01-01 - 2026-01-31"}, {"순찰자 :", "홍길동"}}
 
-        Dim frm As New frmExportExcel()
+        Dim frm As New frmExportExcel(), bOpenAfterExport As Boolean = True
         frm.ExportToString(szTitle, szCondition, pGrid)
         Dialogs(DialogResult.OK, Sub() frm.ShowDialog(),
                 Sub(pForm As Form)
                     If pForm Is frm Then
                         CType(frm.Controls.Find("FlowLayoutPanel1", True)(0).Controls(1), CheckBox).Checked = False
                         CType(frm.Controls.Find("btnExport", True)(0), Button).PerformClick()
+                        bOpenAfterExport = frm.Visible
                         frm.Close()
                     Else
                         pForm.Controls.OfType(Of ComboBox).First(Function(c) c.Text = szTitle).Text = szFile
@@ -30,6 +30,7 @@ Public Class ExportExcelTests
                     End If
                 End Sub)
 
+        Assert.False(bOpenAfterExport)
         Using pPackage As New ExcelPackage(New FileInfo(szFile))
             Dim pSheet = pPackage.Workbook.Worksheets(1)
             Assert.Equal(szTitle, pSheet.Name)

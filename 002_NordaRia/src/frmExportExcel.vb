@@ -222,6 +222,8 @@ Public Class frmExportExcel
 
         Me.Cursor = Cursors.Arrow
         Me.Enabled = True
+        ' Mono ignores the export's own Close while the form is disabled.
+        Me.Close()
 
     End Sub
 
