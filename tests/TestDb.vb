@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 Imports NordaRia
 
 ' The tests share the program's globals (DB_FILE, CONFIG_FILE, READER_NAME ...), so they run one at a time.
@@ -23,4 +24,18 @@ Public Module TestDb
             Assert.True(pDb.ExecuteSQL(szOne), szOne)
         Next
     End Sub
+
+    ''' <summary>Brings DB_FILE up to date through f메인화면's own DatabaseUpdate, on a main window that is never shown.</summary>
+    Public Sub UpdateDb()
+        Using f As New f메인화면
+            f.GetType().GetMethod("DatabaseUpdate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+        End Using
+    End Sub
+
+    ''' <summary>Writes a reader file (id 0000001A) as the CNoDriverStick stand-in reads it, in the test folder of DB_FILE.</summary>
+    Public Function NewReaderFile(ByVal nOffset As Integer, ParamArray szRecords() As String) As String
+        Dim szFile As String = Path.Combine(Path.GetDirectoryName(modVariant.DB_FILE), "NoDriverStick.txt")
+        File.WriteAllLines(szFile, {"ID=0000001A", "VERSION=NDS 2.1", "OFFSET=" & nOffset}.Concat(szRecords))
+        Return szFile
+    End Function
 End Module
