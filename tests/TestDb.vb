@@ -69,4 +69,11 @@ Public Module TestDb
             f.GetType().GetMethod("DatabaseUpdate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
         End Using
     End Sub
+
+    ''' <summary>Writes a reader file (id 0000001A) as the CNoDriverStick stand-in reads it, in the test folder of DB_FILE.</summary>
+    Public Function NewReaderFile(ByVal nOffset As Integer, ParamArray szRecords() As String) As String
+        Dim szFile As String = Path.Combine(Path.GetDirectoryName(modVariant.DB_FILE), "NoDriverStick.txt")
+        File.WriteAllLines(szFile, {"ID=0000001A", "VERSION=NDS 2.1", "OFFSET=" & nOffset}.Concat(szRecords))
+        Return szFile
+    End Function
 End Module
