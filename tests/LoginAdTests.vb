@@ -16,7 +16,7 @@ Public Class LoginAdTests
     <Fact>
     Public Sub AdsShowAndTodaysChoiceIsStored()
         NewDb()
-        Migrate()
+        UpdateDb()
         Dim szAdPath As String = Path.Combine(pServers.szRunPath, "ads", "AD", "NorlerelPatrol")
         For Each szKind As String In {"L", "P"}
             File.WriteAllText(Path.Combine(szAdPath, "ADImage" & szKind & ".txt"), "TIME=20260101090001 URL : http://www.example.com/" & szKind)

@@ -17,11 +17,11 @@ Public Class RemoteBackupTests
     <Fact>
     Public Sub ExitRegistersUploadsAndReports()
         NewDb()
-        Migrate()
+        UpdateDb()
         Exec("INSERT INTO tbConfig (ConfigID, ConfigValue) VALUES ('NORLEREL_BACKUP_SITEID', '0')",
              "INSERT INTO tbConfig (ConfigID, ConfigValue) VALUES ('NORLEREL_BACKUP_RUN', '1')")
         Using f As New f메인화면
-            FormsTests.Dialogs(DialogResult.Yes,
+            Dialogs(DialogResult.Yes,
                 Sub()
                     Dim nFlags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
                     f.GetType().GetMethod("Form1_FormClosing", nFlags).Invoke(f, {f, New FormClosingEventArgs(CloseReason.UserClosing, False)})
@@ -41,10 +41,10 @@ Public Class RemoteBackupTests
     <Fact>
     Public Sub UnknownSiteUploadsNothing()
         NewDb()
-        Migrate()
+        UpdateDb()
         Exec("INSERT INTO tbConfig (ConfigID, ConfigValue) VALUES ('NORLEREL_BACKUP_SITEID', '99')")
         Using f As New f데이터서버백업
-            FormsTests.Dialogs(DialogResult.OK, Sub() f.ShowDialog())
+            Dialogs(DialogResult.OK, Sub() f.ShowDialog())
         End Using
         Assert.Matches("\b99 \S+ -> Status=0", File.ReadAllText(RunFile("logs", "backup.log")))
         Assert.False(Directory.Exists(RunFile("ftp", "0000000099")))

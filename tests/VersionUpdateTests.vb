@@ -22,7 +22,7 @@ Public Class VersionUpdateTests
     Private Function RunUpdate(ByVal szPublished As String) As VersionUpdate
         File.WriteAllText(Path.Combine(szUpdatePath, "Version.txt"), szPublished)
         Dim pUpdate As New VersionUpdate With {.UPDATEPROGRAM = "NorlerelPatrol_M2_1_0", .APPLICATIONVERSION = "1.2.3.4"}
-        FormsTests.Dialogs(DialogResult.OK, Sub() pUpdate.ShowDialog())
+        Dialogs(DialogResult.OK, Sub() pUpdate.ShowDialog())
         Return pUpdate
     End Function
 
