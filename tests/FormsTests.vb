@@ -6,7 +6,7 @@ Public Class FormsTests
     ''' Runs pAction while a timer answers every message box with pAnswer (their texts are returned)
     ''' and hands each other modal form, once, to pOnDialog, posted so that it runs in the form's own loop.
     ''' </summary>
-    Private Shared Function Dialogs(ByVal pAnswer As DialogResult, ByVal pAction As Action, Optional ByVal pOnDialog As Action(Of Form) = Nothing) As List(Of String)
+    Friend Shared Function Dialogs(ByVal pAnswer As DialogResult, ByVal pAction As Action, Optional ByVal pOnDialog As Action(Of Form) = Nothing) As List(Of String)
         Dim szTexts As New List(Of String), pSeen As New HashSet(Of Form)
         Dim pTimer As New Timer With {.Interval = 50}
         AddHandler pTimer.Tick,

@@ -78,7 +78,6 @@ Public Class LoginForm1
                 If sktCheck IsNot Nothing Then
                     sktCheck.Close()
                 End If
-                Throw e
             End Try
 
             If sktCheck IsNot Nothing Then
