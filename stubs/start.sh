@@ -10,5 +10,5 @@ EXE="$ROOT/002_NordaRia/src/bin/Debug/net48/NordaRia.exe"
 "$ROOT/stubs/servers.sh" start "$RUN"
 trap '"$ROOT/stubs/servers.sh" stop' EXIT
 trap 'exit 130' INT TERM
-export PATH="$ROOT/stubs/explorer:$PATH" MONO_IOMAP=all EXPLORER_LOG="$RUN/explorer.log"
+export LANG="${LANG:-C.UTF-8}" PATH="$ROOT/stubs/explorer:$PATH" MONO_IOMAP=all EXPLORER_LOG="$RUN/explorer.log"
 if [ -n "${DISPLAY:-}" ]; then mono "$EXE" "$@"; else xvfb-run -a mono "$EXE" "$@"; fi
