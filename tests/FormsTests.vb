@@ -2,14 +2,6 @@ Imports System.Reflection
 Imports NordaRia
 
 Public Class FormsTests
-    Friend Shared Sub Grant(ByVal bSave As Boolean, ByVal bDelete As Boolean)
-        pUserGrant = New modVariant.UserGrant With {.Grant_Search = True, .Grant_Print = True, .Grant_Save = bSave, .Grant_Delete = bDelete}
-    End Sub
-
-    Friend Shared Function Scalar(ByVal szSQL As String) As String
-        Return New CLibrary.MSACCESS(DB_FILE, "").GetDataValue(szSQL) & ""
-    End Function
-
     <Fact>
     Public Sub CompanySaveIsShownOnReloadAndNeedsItsName()
         NewDb()

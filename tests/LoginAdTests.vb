@@ -10,7 +10,7 @@ Public Class LoginAdTests
     End Sub
 
     Private Shared Function Config(ByVal szID As String) As String
-        Return FormsTests.Scalar(String.Format("SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = '{0}'", szID))
+        Return Scalar(String.Format("SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = '{0}'", szID))
     End Function
 
     <Fact>

@@ -5,10 +5,6 @@ Imports NordaRia
 Public Class MainFormTests
     Private Shared szNetworkCheck As String = NETWORK_CHECK_ADDRESS
 
-    Private Shared Function Scalar(ByVal szSQL As String) As String
-        Return New CLibrary.MSACCESS(DB_FILE, "").GetDataValue(szSQL) & ""
-    End Function
-
     ''' <summary>Shows the main window and pumps messages until its start-up timer has run; pOnDialog gets each modal form.</summary>
     Private Shared Function Start(ByVal pOnDialog As Action(Of Form)) As List(Of String)
         ' The backup server does not answer here, so closing neither registers nor reports.

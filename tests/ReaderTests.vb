@@ -13,10 +13,6 @@ Public Class ReaderTests
         Return New CLibrary.MSACCESS(DB_FILE, "").GetDataTable(szSQL).Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray()
     End Function
 
-    Private Shared Sub Grant()
-        pUserGrant = New modVariant.UserGrant With {.Grant_Search = True, .Grant_Print = True, .Grant_Save = True, .Grant_Delete = True}
-    End Sub
-
     ''' <summary>The reader as connected: a fresh cls통신 on the reader file.</summary>
     Private Shared Sub Connect(ByVal szFile As String)
         pDeviceComm = New cls통신 With {.DevicePath = szFile, .DeviceID = "0000001A", .IsDeviceConnect = True}
@@ -109,7 +105,7 @@ Public Class ReaderTests
     Public Sub ReaderRegistrationChecksSavesTakesTheReaderIdAndDeletes()
         NewDb()
         UpdateDb()
-        Grant()
+        Grant(True, True)
         Connect(NewReaderFile(0))
         Using f As New f순찰리더기등록
             f.Show()
@@ -140,7 +136,7 @@ Public Class ReaderTests
     Public Sub MemberRegistrationSavesDeletesAndBulkRegistersTheReadersTags()
         NewDb()
         UpdateDb()
-        Grant()
+        Grant(True, True)
         Connect(NewReaderFile(0, "2024-03-05 09:30:00|196615", "2024-03-05 09:31:00|196616", "2024-03-05 09:32:00|196615"))
         Using f As New f순찰자등록
             f.Show()
@@ -175,7 +171,7 @@ Public Class ReaderTests
     Public Sub PointRegistrationSavesDeletesAndBulkRegistersTheReadersTags()
         NewDb()
         UpdateDb()
-        Grant()
+        Grant(True, True)
         Connect(NewReaderFile(0, "2024-03-05 09:30:00|65536", "2024-03-05 09:31:00|65537"))
         Using f As New f순찰지점등록
             f.Show()

@@ -29,7 +29,7 @@ Public Class RemoteBackupTests
                 End Sub)
         End Using
 
-        Dim szSiteID As String = FormsTests.Scalar("SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'NORLEREL_BACKUP_SITEID'")
+        Dim szSiteID As String = Scalar("SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'NORLEREL_BACKUP_SITEID'")
         Assert.True(File.Exists(RunFile("backup", "sites", szSiteID & ".txt")))
         Assert.Single(Directory.GetFiles(RunFile("ftp", Val(szSiteID).ToString("0000000000")), "*.zip"))
         Dim szBackup As String = Directory.GetFiles(RunFile("backup", "backups")).Select(Function(s) File.ReadAllText(s)).Single(Function(s) s.StartsWith(String.Format("SiteID={0};", szSiteID)))

@@ -7,7 +7,7 @@ Public Class SettingsTests
     Public Sub ReportSettingsAreSavedAndReadBack()
         NewDb()
         UpdateDb()
-        FormsTests.Grant(True, False)
+        Grant(True, False)
         Using f As New f보고서설정
             f.Show()
             f.DateTimePicker1.Value = #1/1/2015 6:00:00 AM#
@@ -43,7 +43,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub OperatorsAreSavedAndDeletedButTheFixedOnesKept()
         NewDb()
-        FormsTests.Grant(True, True)
+        Grant(True, True)
         Using f As New f관리자등록
             f.Show()
             f.btnNew.PerformClick()
@@ -55,13 +55,13 @@ Public Class SettingsTests
             f.TextBox4.Text = "1"
             Assert.Empty(Dialogs(DialogResult.OK, AddressOf f.btnSave.PerformClick))
             Assert.Equal("야간", f.DataGridView1.CurrentRow.Cells("운영자아이디").Value)
-            Assert.Equal("홍길동|1|Y|Y||", FormsTests.Scalar("SELECT NAME & '|' & PW & '|' & PWR1 & '|' & PWR2 & '|' & PWR3 & '|' & PWR4 FROM TBUSERID WHERE USERID = '야간'"))
+            Assert.Equal("홍길동|1|Y|Y||", Scalar("SELECT NAME & '|' & PW & '|' & PWR1 & '|' & PWR2 & '|' & PWR3 & '|' & PWR4 FROM TBUSERID WHERE USERID = '야간'"))
             Assert.Equal({"선택하신 운영자를 삭제하시겠습니까?"}, Dialogs(DialogResult.Yes, AddressOf f.btnDelete.PerformClick))
             Assert.Equal(3, f.DataGridView1.Rows.Count)
             f.TextBox1.Text = "최고관리자"
             Assert.Equal({"삭제할 수 없는 아이디 입니다."}, Dialogs(DialogResult.Yes, AddressOf f.btnDelete.PerformClick))
         End Using
-        Assert.Equal("3", FormsTests.Scalar("SELECT COUNT(*) FROM TBUSERID"))
+        Assert.Equal("3", Scalar("SELECT COUNT(*) FROM TBUSERID"))
     End Sub
 
     ''' <summary>데이터베이스경로지정: a missing file is refused; an existing one becomes DB_FILE and goes to the INI.</summary>
@@ -70,7 +70,7 @@ Public Class SettingsTests
         Dim szDir As String = NewDb()
         Dim szOld As String = DB_FILE, szOther As String = Path.Combine(szDir, "Other.mdb")
         File.Copy(DB_FILE, szOther)
-        FormsTests.Grant(True, False)
+        Grant(True, False)
         Using f As New f데이터베이스경로지정
             f.Show()
             Assert.Equal(szOld, f.tbDBFile.Text)
@@ -112,7 +112,7 @@ Public Class SettingsTests
                     Assert.Equal({"데이터 파일 복구가 완료되었습니다."}, szTexts)
                 End Using
                 DB_FILE = szLive
-                Assert.Equal("문 열림", FormsTests.Scalar("SELECT CHECKNAME FROM TBCHECKCD"))
+                Assert.Equal("문 열림", Scalar("SELECT CHECKNAME FROM TBCHECKCD"))
                 Assert.Equal("old", File.ReadAllText(Directory.GetFiles(szApp, "Patrol_*.mdb").Single(Function(s) Not s.EndsWith("Blank.mdb"))))
 
                 Assert.Equal({String.Format("선택하신 백업파일 [ {0} ]을 삭제하시겠습니까?", szName), "백업파일을 삭제하였습니다."},

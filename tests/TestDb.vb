@@ -70,6 +70,14 @@ Public Module TestDb
         End Using
     End Sub
 
+    Public Sub Grant(ByVal bSave As Boolean, ByVal bDelete As Boolean)
+        pUserGrant = New modVariant.UserGrant With {.Grant_Search = True, .Grant_Print = True, .Grant_Save = bSave, .Grant_Delete = bDelete}
+    End Sub
+
+    Public Function Scalar(ByVal szSQL As String) As String
+        Return New CLibrary.MSACCESS(DB_FILE, "").GetDataValue(szSQL) & ""
+    End Function
+
     ''' <summary>Writes a reader file (id 0000001A) as the CNoDriverStick stand-in reads it, in the test folder of DB_FILE.</summary>
     Public Function NewReaderFile(ByVal nOffset As Integer, ParamArray szRecords() As String) As String
         Dim szFile As String = Path.Combine(Path.GetDirectoryName(modVariant.DB_FILE), "NoDriverStick.txt")
