@@ -32,6 +32,9 @@ Public Class VersionUpdateTests
         Assert.True(pUpdate.APPLICATIONUPDATE)
         Assert.Equal("new", File.ReadAllText(szAppFile))
         Assert.Equal("old", File.ReadAllText(szAppFile & "_OLDVERSIONFILE"))
+        ' The next start removes the kept old file.
+        RunUpdate("1.2.3.4")
+        Assert.False(File.Exists(szAppFile & "_OLDVERSIONFILE"))
     End Sub
 
     <Fact>

@@ -92,8 +92,7 @@ Public Class VersionUpdate
         'old version file remove
         For Each file As String In My.Computer.FileSystem.GetFiles(My.Application.Info.DirectoryPath)
             Try
-                file = file.ToUpper
-                If file.IndexOf("_OLDVERSIONFILE") > 0 Then
+                If file.ToUpper.IndexOf("_OLDVERSIONFILE") > 0 Then
                     System.IO.File.Delete(file)
                 End If
             Catch ex As Exception
