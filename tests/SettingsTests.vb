@@ -85,22 +85,23 @@ Public Class SettingsTests
     End Sub
 
     ''' <summary>
-    ''' 데이터백업 lists the backup it makes beside the program; 데이터복구 (from the menu) makes it the
-    ''' program's Patrol.mdb and keeps the old one aside; the backup is then deleted.
+    ''' 데이터백업 lists the backup it makes beside the program; 데이터복구 (from the menu) puts it into
+    ''' DB_FILE, set to another path than the program's Patrol.mdb, and keeps the replaced file aside
+    ''' beside it; the backup is then deleted.
     ''' </summary>
     <Fact>
     Public Sub BackupIsListedRestoredAndDeleted()
-        NewDb()
+        Dim szDir As String = NewDb()
         Exec("INSERT INTO TBCHECKCD (CHECKCODE, CHECKNAME) VALUES ('01', '문 열림')")
         Dim szApp As String = Global.NordaRia.My.Application.Info.DirectoryPath
-        Dim szLive As String = Path.Combine(szApp, "Patrol.mdb"), szBackupDir As String = Path.Combine(szApp, "Backup")
-        File.WriteAllText(szLive, "old")
+        Dim szBackupDir As String = Path.Combine(szApp, "Backup")
         Try
             Using f As New f데이터백업
                 f.Show()
                 Assert.Equal({"백업이 완료되었습니다."}, Dialogs(DialogResult.OK, AddressOf f.btnBackup.PerformClick))
                 Dim szName As String = f.DataGridView1.CurrentRow.Cells(0).Value
                 Assert.Matches("^Patrol_\d{12}\.mdb$", szName)
+                Exec("UPDATE TBCHECKCD SET CHECKNAME = '창문 열림'")
 
                 Using fMain As New f메인화면
                     Dim szTexts = Dialogs(DialogResult.OK, AddressOf fMain.데이터복구ToolStripMenuItem.PerformClick,
@@ -111,9 +112,9 @@ Public Class SettingsTests
                                           End Sub)
                     Assert.Equal({"데이터 파일 복구가 완료되었습니다."}, szTexts)
                 End Using
-                DB_FILE = szLive
                 Assert.Equal("문 열림", Scalar("SELECT CHECKNAME FROM TBCHECKCD"))
-                Assert.Equal("old", File.ReadAllText(Directory.GetFiles(szApp, "Patrol_*.mdb").Single(Function(s) Not s.EndsWith("Blank.mdb"))))
+                DB_FILE = Directory.GetFiles(szDir, "Patrol_*.mdb").Single()
+                Assert.Equal("창문 열림", Scalar("SELECT CHECKNAME FROM TBCHECKCD"))
 
                 Assert.Equal({String.Format("선택하신 백업파일 [ {0} ]을 삭제하시겠습니까?", szName), "백업파일을 삭제하였습니다."},
                              Dialogs(DialogResult.Yes, AddressOf f.btnDelete.PerformClick))
@@ -121,9 +122,6 @@ Public Class SettingsTests
                 Assert.Equal(0, f.DataGridView1.Rows.Count)
             End Using
         Finally
-            For Each szFile As String In Directory.GetFiles(szApp, "Patrol*.mdb").Where(Function(s) Not s.EndsWith("Blank.mdb"))
-                File.Delete(szFile)
-            Next
             If Directory.Exists(szBackupDir) Then Directory.Delete(szBackupDir, True)
         End Try
     End Sub

@@ -55,10 +55,10 @@ Public Class f데이터복구
         Try
             ' Appending "" turns an empty cell into an empty string instead of Nothing.
             Dim szBackupFullPath As String = String.Format("{0}\{1}", szBackupPath, DataGridView1.CurrentRow.Cells(0).Value & "")
-            Dim szDBFullPath As String = String.Format("{0}\Patrol.mdb", My.Application.Info.DirectoryPath)
+            Dim szDBFullPath As String = DB_FILE
             ' The aside copy is named to the second and kept beside the live file, outside the
             ' Backup folder, so neither list shows it.
-            Dim szDBBK_FullPath As String = String.Format("{0}\Patrol_{1}.mdb", My.Application.Info.DirectoryPath, Format(Now, "yyyyMMddHHmmss"))
+            Dim szDBBK_FullPath As String = String.Format("{0}\Patrol_{1}.mdb", System.IO.Path.GetDirectoryName(DB_FILE), Format(Now, "yyyyMMddHHmmss"))
             '
             If System.IO.File.Exists(szDBFullPath) = True Then
                 ' Moving frees the live path, because the Copy below does not overwrite and throws
