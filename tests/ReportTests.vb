@@ -69,8 +69,9 @@ Public Class ReportTests
              "INSERT INTO TBCONFIG (CONFIGID, CONFIGVALUE) VALUES ('REPORTTITLE_005', '회차 점검표')")
         Using f As New f회차별순찰보고서 With {.Title = "회차별순찰기록"}
             f.Show()
-            f.DateTimePicker7.Value = #3/5/2024#
-            f.DateTimePicker9.Value = #3/6/2024#
+            ' As the date buttons set them: the end first, then the start a moment later in the day.
+            f.DateTimePicker9.Value = #3/6/2024 8:00:00 AM#
+            f.DateTimePicker7.Value = #3/5/2024 8:00:01 AM#
             f.btnSearch.PerformClick()
             Assert.Equal({"정문", "후문"}, Column(f.DataGridView3, "순찰지점"))
             Assert.Equal({"09:30:00" & vbCrLf & "09:50:00", ""}, Column(f.DataGridView3, "순찰시간_1"))

@@ -159,7 +159,7 @@ Public Class f회차별순찰보고서
 
                 dtTmp = DateAdd(DateInterval.Day, 1, dtTmp)
 
-                If dtTmp > dtEnd Then
+                If dtTmp.Date > dtEnd.Date Then
                     Exit Do
                 End If
             Loop While nCount < 12
