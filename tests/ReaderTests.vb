@@ -145,12 +145,12 @@ Public Class ReaderTests
             f.TextBox2.Text = "홍길동"
             Assert.Equal({"순찰자 정보를 저장하시겠습니까?"}, Dialogs(DialogResult.Yes, AddressOf f.btnSave.PerformClick))
             f.TextBox3.Text = "010-1234-5678"
+            f.TextBox4.Text = "야간"
             Dialogs(DialogResult.Yes, AddressOf f.btnSave.PerformClick)
             Assert.Equal({"0000000001|0000000001|홍길동|010-1234-5678"}, Rows("SELECT SFT_NB, CRD_NB, EMP_NM, EMP_HP FROM TBMEMBER"))
             Assert.Equal({"순찰자 정보를 삭제하시겠습니까?"}, Dialogs(DialogResult.Yes, AddressOf f.btnDelete.PerformClick))
             Assert.Equal(0, f.DataGridView1.Rows.Count)
-            f.btnNew.PerformClick()
-            Assert.Equal("", f.TextBox2.Text)
+            Assert.Equal("|||", String.Join("|", f.TextBox1.Text, f.TextBox2.Text, f.TextBox3.Text, f.TextBox4.Text))
 
             Dim szTexts = Dialogs(DialogResult.Yes, AddressOf f.Button2.PerformClick,
                                   Sub(pBulk As f순찰자일괄등록)

@@ -177,7 +177,7 @@ Public Class f순찰자등록
 
             LoadReaderList()
 
-            MelteLioImageButtonBase2_Click(Nothing, System.EventArgs.Empty)
+            Button1_Click(Nothing, System.EventArgs.Empty)
         End If
 
     End Sub
