@@ -72,7 +72,7 @@ Public Class Encryption
             Result = Convert.ToBase64String(EncryptedData)
 
         Catch ex As Exception
-
+            Result = Nothing
         End Try
         Return Result
     End Function
@@ -147,7 +147,7 @@ Public Class Encryption
                                               0, _
                                               decryptedByteCount)
         Catch ex As Exception
-
+            Result = Nothing
         End Try
         Return Result
     End Function

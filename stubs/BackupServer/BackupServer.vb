@@ -42,7 +42,7 @@ Module BackupServer
             Using pClient
                 Dim pStream As NetworkStream = pClient.GetStream()
                 Do
-                    Dim szMessage As String = ReadFrame(pStream, pEncrypt)
+                    Dim szMessage As String = ReadFrame(pStream, pEncrypt) & ""
                     Dim arrMessage() As String = szMessage.Split(New Char() {"'"c}, 3)
                     If arrMessage.Length = 3 Then
                         Dim szReply As String
