@@ -130,6 +130,24 @@ Public Class FormsTests
         Assert.Contains("홍길동", szShown)
     End Sub
 
+    ''' <summary>
+    ''' The toolbar's VSImageButton: selecting one before it is placed in a container is kept; once placed, selecting
+    ''' one unselects its siblings unless its UnselectOtherButtons is off.
+    ''' </summary>
+    <Fact>
+    Public Sub ImageButtonsUnselectTheirSiblingsOnlyWhenAsked()
+        Dim pFirst As New VSImageButton With {.Selectable = True, .Selected = True}
+        Dim pSecond As New VSImageButton With {.Selectable = True, .UnselectOtherButtons = False}
+        Using pPanel As New Panel
+            pPanel.Controls.AddRange({pFirst, pSecond})
+            pSecond.Selected = True
+            Assert.True(pFirst.Selected)
+            pFirst.Selected = False
+            pFirst.Selected = True
+            Assert.False(pSecond.Selected)
+        End Using
+    End Sub
+
     ''' <summary>The start after an update shows the update notice once and clears SYSTEM_UPDATE.</summary>
     <Fact>
     Public Sub CheckUpdateShowsTheNoticeAfterAnUpdate()

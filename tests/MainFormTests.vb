@@ -46,7 +46,7 @@ Public Class MainFormTests
 
     ''' <summary>
     ''' The first start writes the INI, copies in the blank database and brings it to the last version, refuses a
-    ''' wrong password, logs 중간관리자 in with his rights and menus, and keeps the backup consent open until it is saved.
+    ''' wrong password and a login with no operator chosen, logs 중간관리자 in with his rights and menus, and keeps the backup consent open until it is saved.
     ''' </summary>
     <Fact>
     Public Sub FirstStartSetsUpTheDatabaseLogsInAndTakesTheBackupConsent()
@@ -58,6 +58,9 @@ Public Class MainFormTests
             Sub(pForm As Form)
                 If TypeOf pForm Is LoginForm1 Then
                     Dim pLogin As LoginForm1 = pForm
+                    pLogin.PasswordTextBox.Text = "9999"
+                    pLogin.btnConfirm.PerformClick()
+                    pLogin.ComboBox1.SelectedIndex = -1
                     pLogin.PasswordTextBox.Text = "9999"
                     pLogin.btnConfirm.PerformClick()
                     pLogin.ComboBox1.SelectedItem = "중간관리자"
@@ -81,7 +84,7 @@ Public Class MainFormTests
             End Sub)
         Dim f As f메인화면 = Global.NordaRia.My.MyProject.Forms.f메인화면
         Try
-            Assert.Equal({"비밀번호가 틀렸습니다.", "담당자 이메일이 입력되지 않았습니다."}, szTexts)
+            Assert.Equal({"비밀번호가 틀렸습니다.", "비밀번호가 틀렸습니다.", "담당자 이메일이 입력되지 않았습니다."}, szTexts)
             Assert.True(bConsentOpen)
             Assert.Equal(DB_FILE, GetConfigValue("DATABASE", "FILE"))
             Assert.Equal("20190811.002", Scalar("SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'DB_VER'"))

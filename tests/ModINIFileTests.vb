@@ -12,12 +12,15 @@ Public Class ModINIFileTests
         Assert.Equal(szFirst, modVariant.DB_FILE)
     End Sub
 
+    ''' <summary>Other keys are kept; a file that cannot be written (its folder is gone) answers False.</summary>
     <Fact>
     Public Sub SetConfigValueKeepsOtherKeys()
-        NewDb()
+        Dim szDir As String = NewDb()
         Assert.True(modINIFile.SetConfigValue("EXPORT", "A", "1"))
         Assert.True(modINIFile.SetConfigValue("EXPORT", "B", "2"))
         Assert.Equal("1", modINIFile.GetConfigValue("EXPORT", "A"))
         Assert.Equal("2", modINIFile.GetConfigValue("EXPORT", "B"))
+        modINIFile.CONFIG_FILE = Path.Combine(szDir, "gone", "NorlerelPatrol.ini")
+        Assert.False(modINIFile.SetConfigValue("EXPORT", "A", "3"))
     End Sub
 End Class

@@ -99,6 +99,15 @@ Public Class ReaderTests
                       "20240305|100500|P|0000100001|홍길동|001|미등록 순찰지점|0"},
                      Rows("SELECT RCV_DT, RCV_TM, RCV_TY, CRD_NB, EMP_NM, CRD_RDR, RDR_NM, PATROLSEQ FROM TBRCVDATA ORDER BY RCV_TM"))
         Assert.Equal(0, pDeviceComm.순찰기록수())
+
+        ' A record that cannot be stored stays on the reader.
+        Exec("CREATE TRIGGER NoStore BEFORE INSERT ON TBRCVDATA BEGIN SELECT RAISE(ABORT, 'locked'); END")
+        NewReaderFile(0, "2024-03-06 09:30:00|196615")
+        Using f As New f순찰기록수집
+            f.Show()
+            Assert.Equal({"순찰기록 다운로드가 완료되었습니다."}, Dialogs(DialogResult.OK, AddressOf f.btnStart.PerformClick))
+        End Using
+        Assert.Equal(1, pDeviceComm.순찰기록수())
     End Sub
 
     <Fact>
@@ -110,9 +119,11 @@ Public Class ReaderTests
         Using f As New f순찰리더기등록
             f.Show()
             Assert.Equal("001", f.TextBox5.Text)
-            f.TextBox5.Text = "256"
             f.TextBox1.Text = "정문 리더기"
-            Assert.Equal({"순찰리더기ID는 001부터 255까지 가능합니다."}, Dialogs(DialogResult.OK, AddressOf f.btnSave.PerformClick))
+            For Each szID As String In {"256", "1000"}
+                f.TextBox5.Text = szID
+                Assert.Equal({"순찰리더기ID는 001부터 255까지 가능합니다."}, Dialogs(DialogResult.OK, AddressOf f.btnSave.PerformClick))
+            Next
             f.TextBox5.Text = "7"
             f.TextBox1.Text = ""
             Assert.Equal({"순찰기명을 입력하여 주십시오."}, Dialogs(DialogResult.OK, AddressOf f.btnSave.PerformClick))
@@ -129,6 +140,8 @@ Public Class ReaderTests
             Assert.Equal({"선택하신 순찰리더기를 삭제하시겠습니까?"}, Dialogs(DialogResult.Yes, AddressOf f.btnDelete.PerformClick))
             Assert.Equal(0, f.DataGridView1.Rows.Count)
             Assert.Equal("001", f.TextBox5.Text)
+            Assert.Equal({"등록된 순찰리더기ID가 아닙니다."}, Dialogs(DialogResult.OK, AddressOf f.btnDelete.PerformClick))
+            Assert.NotNull(LastIcon)
         End Using
     End Sub
 
@@ -187,6 +200,9 @@ Public Class ReaderTests
             Assert.Equal(3, Val(f.DataGridView1.Rows(0).Cells("순찰순번").Value))
             Assert.Equal({"순찰지점 정보를 삭제하시겠습니까?"}, Dialogs(DialogResult.Yes, AddressOf f.btnDelete.PerformClick))
             Assert.Equal("", f.TextBox1.Text)
+            f.TextBox1.Text = "0000000001"
+            Assert.Equal({"등록된 순찰지점ID가 아닙니다."}, Dialogs(DialogResult.OK, AddressOf f.btnDelete.PerformClick))
+            Assert.NotNull(LastIcon)
 
             Dim szTexts = Dialogs(DialogResult.Yes, AddressOf f.Button2.PerformClick,
                                   Sub(pBulk As f순찰지점일괄등록)

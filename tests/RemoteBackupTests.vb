@@ -13,7 +13,7 @@ Public Class RemoteBackupTests
         Return Path.Combine({pServers.szRunPath}.Concat(arrPath).ToArray())
     End Function
 
-    ''' <summary>Exit with the remote backup agreed: the site is registered, backed up over FTP and reported.</summary>
+    ''' <summary>Exit with the remote backup agreed: the site is registered, backed up over FTP and reported; a failed upload is not completed.</summary>
     <Fact>
     Public Sub ExitRegistersUploadsAndReports()
         NewDb()
@@ -35,6 +35,18 @@ Public Class RemoteBackupTests
         Dim szBackup As String = Directory.GetFiles(RunFile("backup", "backups")).Select(Function(s) File.ReadAllText(s)).Single(Function(s) s.StartsWith(String.Format("SiteID={0};", szSiteID)))
         Assert.Contains(vbLf & "Done=", szBackup)
         Assert.Contains(String.Format(";SiteID={0};", szSiteID), File.ReadAllText(RunFile("backup", "reports.txt")))
+
+        ' An upload that fails (a file stands where the site's FTP folder was) is not reported as completed.
+        Dim szFtpDir As String = RunFile("ftp", Val(szSiteID).ToString("0000000000"))
+        Directory.Delete(szFtpDir, True)
+        File.WriteAllText(szFtpDir, "")
+        Using f As New f데이터서버백업 With {.Shutdown = True}
+            Dialogs(DialogResult.OK, Sub() f.ShowDialog())
+        End Using
+        Dim szBackups = Directory.GetFiles(RunFile("backup", "backups")).Select(Function(s) File.ReadAllText(s)).Where(Function(s) s.StartsWith(String.Format("SiteID={0};", szSiteID))).ToArray()
+        Assert.Equal(2, szBackups.Length)
+        Assert.Single(szBackups, Function(s) s.Contains(vbLf & "Done="))
+        File.Delete(szFtpDir)
     End Sub
 
     ''' <summary>A site the service does not know fails 가입확인 and uploads nothing.</summary>

@@ -87,7 +87,7 @@ Public Class SettingsTests
     ''' <summary>
     ''' 데이터백업 lists the backup it makes beside the program; 데이터복구 (from the menu) puts it into
     ''' DB_FILE, set to another path than the program's Patrol.mdb, and keeps the replaced file aside
-    ''' beside it; the backup is then deleted.
+    ''' beside it (a backup gone meanwhile leaves DB_FILE as it was); the backup is then deleted.
     ''' </summary>
     <Fact>
     Public Sub BackupIsListedRestoredAndDeleted()
@@ -103,14 +103,20 @@ Public Class SettingsTests
                 Assert.Matches("^Patrol_\d{12}\.mdb$", szName)
                 Exec("UPDATE TBCHECKCD SET CHECKNAME = '창문 열림'")
 
+                Dim szBackup As String = Path.Combine(szBackupDir, szName)
                 Using fMain As New f메인화면
-                    Dim szTexts = Dialogs(DialogResult.OK, AddressOf fMain.데이터복구ToolStripMenuItem.PerformClick,
+                    ' bGone: the listed backup is moved away before 복구 is pressed.
+                    Dim pRestoreBackup = Function(bGone As Boolean) Dialogs(DialogResult.OK, AddressOf fMain.데이터복구ToolStripMenuItem.PerformClick,
                                           Sub(pRestore As f데이터복구)
                                               pRestore.DataGridView1.CurrentCell = pRestore.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(0).Value = szName).Cells(0)
+                                              If bGone Then File.Move(szBackup, szBackup & ".gone")
                                               pRestore.btnRestore.PerformClick()
                                               pRestore.Close()
                                           End Sub)
-                    Assert.Equal({"데이터 파일 복구가 완료되었습니다."}, szTexts)
+                    Assert.Equal({"데이터 파일 복구 도중 장애가 발생하였습니다."}, pRestoreBackup(True))
+                    Assert.Equal("창문 열림", Scalar("SELECT CHECKNAME FROM TBCHECKCD"))
+                    File.Move(szBackup & ".gone", szBackup)
+                    Assert.Equal({"데이터 파일 복구가 완료되었습니다."}, pRestoreBackup(False))
                 End Using
                 Assert.Equal("문 열림", Scalar("SELECT CHECKNAME FROM TBCHECKCD"))
                 DB_FILE = Directory.GetFiles(szDir, "Patrol_*.mdb").Single()

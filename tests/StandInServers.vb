@@ -8,11 +8,7 @@ Public Class StandInServers
     Private ReadOnly szScript As String
 
     Public Sub New()
-        Dim szRoot As String = AppDomain.CurrentDomain.BaseDirectory
-        While Not File.Exists(Path.Combine(szRoot, "NordaRia.slnx"))
-            szRoot = Path.GetDirectoryName(szRoot.TrimEnd("/"c))
-        End While
-        szScript = Path.Combine(szRoot, "stubs", "servers.sh")
+        szScript = Path.Combine(ProjectRoot(), "stubs", "servers.sh")
         Run("start " & szRunPath)
     End Sub
 

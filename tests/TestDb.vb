@@ -25,6 +25,9 @@ Public Module TestDb
         Next
     End Sub
 
+    ''' <summary>The icon of the last message box that Dialogs answered (Nothing when it showed none).</summary>
+    Public LastIcon As Object
+
     ''' <summary>
     ''' Runs pAction while a timer answers every message box with pAnswer (their texts are returned)
     ''' and hands each other modal form, once, to pOnDialog, posted so that it runs in the form's own loop.
@@ -36,7 +39,10 @@ Public Module TestDb
             Sub()
                 For Each pForm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
                     If pForm.GetType().Name = "MessageBoxForm" Then
-                        If pSeen.Add(pForm) Then szTexts.Add(CStr(pForm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(pForm)))
+                        If pSeen.Add(pForm) Then
+                            szTexts.Add(CStr(pForm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(pForm)))
+                            LastIcon = pForm.GetType().GetField("icon_image", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(pForm)
+                        End If
                         pForm.DialogResult = pAnswer
                     ElseIf pForm.Modal AndAlso pOnDialog IsNot Nothing AndAlso pSeen.Add(pForm) Then
                         pForm.BeginInvoke(Sub() pOnDialog(pForm))
@@ -76,6 +82,15 @@ Public Module TestDb
 
     Public Function Scalar(ByVal szSQL As String) As String
         Return New CLibrary.MSACCESS(DB_FILE, "").GetDataValue(szSQL) & ""
+    End Function
+
+    ''' <summary>The project's folder (the one holding NordaRia.slnx).</summary>
+    Public Function ProjectRoot() As String
+        Dim szRoot As String = AppDomain.CurrentDomain.BaseDirectory
+        While Not File.Exists(Path.Combine(szRoot, "NordaRia.slnx"))
+            szRoot = Path.GetDirectoryName(szRoot.TrimEnd("/"c))
+        End While
+        Return szRoot
     End Function
 
     ''' <summary>Writes a reader file (id 0000001A) as the CNoDriverStick stand-in reads it, in the test folder of DB_FILE.</summary>

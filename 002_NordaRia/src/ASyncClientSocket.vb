@@ -157,6 +157,11 @@ Public Class ASyncClientSocket
                         Catch ex As Exception
                             Debug.Print(ex.ToString)
                         End Try
+                        ' Zero bytes: the peer closed the connection, so nothing is re-armed.
+                        If count = 0 Then
+                            RaiseEvent DisConnected(Me)
+                            Exit Sub
+                        End If
                         ' Re-armed only after the DataArrived handlers return, so the buffer is
                         ' not overwritten while they run. Handlers must copy any bytes they keep.
                         ' An exception from a handler is caught above, so the loop continues.

@@ -325,10 +325,10 @@ Handles HoverTimer.Elapsed
                 _HasFocus = False
             End If
             Invalidate()
-            ' Only selecting unselects the group and raises SelectedChanged; deselecting raises
-            ' nothing.
+            ' Only selecting unselects the group (when UnselectOtherButtons) and raises
+            ' SelectedChanged; deselecting raises nothing.
             If Value Then
-                PrivateUnselectOtherButtons()
+                If UnselectOtherButtons Then PrivateUnselectOtherButtons()
 
                 RaiseEvent SelectedChanged(Me)
             End If
@@ -337,10 +337,11 @@ Handles HoverTimer.Elapsed
     Private _Selected As Boolean
 
     Private Sub PrivateUnselectOtherButtons()
+        ' A button not yet placed in a container (Parent is Nothing) has no siblings.
+        If Parent Is Nothing Then Exit Sub
         For Each ctl As System.Windows.Forms.Control In Parent.Controls
             ' Only direct children of Parent are visited, matched by exact type name, so derived
-            ' button types and buttons in other containers keep their selection. Parent must be
-            ' set when this runs.
+            ' button types and buttons in other containers keep their selection.
             If TypeName(ctl) = TypeName(Me) AndAlso ctl IsNot Me Then
                 If GroupKey IsNot Nothing Then
                     ' VB string equality treats Nothing and "" as equal, so a button with GroupKey
@@ -497,7 +498,7 @@ Handles HoverTimer.Elapsed
         ' event raised here instead.
         If Selectable Then _Selected = True
         Invalidate()
-        If Selectable Then PrivateUnselectOtherButtons()
+        If Selectable And UnselectOtherButtons Then PrivateUnselectOtherButtons()
         RaiseEvent SelectedChanged(Me)
     End Sub
 

@@ -16,7 +16,8 @@ Public Class cls통신
             pTimer.Start()
         Else
             IsDeviceConnect = False
-            pTimer.Close()
+            ' Stopped, not closed: a later DeviceConnect(True) starts it again.
+            pTimer.Stop()
             ' Raised before the fields are cleared, so handlers receive the ID that was connected.
             RaiseEvent evDeviceDisConnect(DeviceID)
             DeviceID = ""
@@ -46,6 +47,7 @@ Public Class cls통신
         ' Events fire only when the ID changes; polling is every 100 ms while no device is present
         ' and every 5000 ms while one is.
         If DeviceID <> strDeviceID Then
+            Dim strLastDeviceID As String = DeviceID
             DeviceID = strDeviceID
             DevicePath = strDevicePath
 
@@ -57,7 +59,7 @@ Public Class cls통신
                 pTimer.Start()
             Else
                 IsDeviceConnect = False
-                RaiseEvent evDeviceDisConnect(DeviceID)
+                RaiseEvent evDeviceDisConnect(strLastDeviceID)
                 pTimer.Stop()
                 pTimer.Interval = 100
                 pTimer.Start()
@@ -136,7 +138,7 @@ Public Class cls통신
                             ' The high 16 bits are scaled by 100000 and the low 16 bits added,
                             ' e.g. CardID &H00030007 gives 3 * 100000 + 7 = 300007, shown as
                             ' "0000300007".
-                            Dim dwid As UInt32 = su1 * 100000 + su2
+                            Dim dwid As Long = CLng(su1) * 100000 + su2
                             Dim strCardID As String = dwid.ToString("0000000000")
 
                             Dim strDT As String = st(index).dt.ToString("yyyy-MM-dd HH:mm:ss")
@@ -145,7 +147,9 @@ Public Class cls통신
                         Next
                     End If
                     ' Reading continues from where the last batch ended until all counted records
-                    ' are fetched.
+                    ' are fetched. A read that gets nothing (the reader gone) ends the download,
+                    ' without clearing the reader.
+                    If iResult <= 0 Then Exit For
                     idx += iResult
                 End While
                 If bClearHistory And Temp.Count > 0 Then

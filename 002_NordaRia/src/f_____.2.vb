@@ -65,9 +65,16 @@ Public Class f데이터복구
                 ' if the target exists.
                 System.IO.File.Move(szDBFullPath, szDBBK_FullPath)
             End If
-            ' If this fails after the move, no live file remains and the old data stays under the
-            ' aside name.
-            System.IO.File.Copy(szBackupFullPath, szDBFullPath)
+            ' If this fails after the move, the aside file is put back as the live one.
+            Try
+                System.IO.File.Copy(szBackupFullPath, szDBFullPath)
+            Catch ex As Exception
+                If System.IO.File.Exists(szDBBK_FullPath) Then
+                    System.IO.File.Delete(szDBFullPath)
+                    System.IO.File.Move(szDBBK_FullPath, szDBFullPath)
+                End If
+                Throw
+            End Try
             '
             MsgBox("데이터 파일 복구가 완료되었습니다.", MsgBoxStyle.Information, "알림")
         Catch ex As Exception

@@ -146,7 +146,7 @@ Public Class f순찰지점등록
     ' Existence is checked before asking, so an unknown ID gets a message and no confirmation
     ' prompt.
     If CInt(Val(db.GetDataValue(String.Format("SELECT COUNT(*) FROM TBPATROLPOINT WHERE PT_ID = '{0}'", szPT_ID.Replace("'", "''"))) & "")) = 0 Then
-      Call MsgBox("등록된 순찰지점ID가 아닙니다.", MsgBoxStyle.Exclamation Or MsgBoxStyle.Question Or MsgBoxStyle.Information, "삭제실패")
+      Call MsgBox("등록된 순찰지점ID가 아닙니다.", MsgBoxStyle.Exclamation, "삭제실패")
       Return
     End If
 
@@ -272,9 +272,9 @@ Public Class f순찰지점등록
           For Each row As DataGridViewRow In DataGridView1.Rows
             ' Cells are read by position, so this depends on the column order in the SELECT.
             If row.Cells(0).Value = TextBox1.Text Then
-              TextBox2.Text = row.Cells(1).Value
-              TextBox3.Text = row.Cells(2).Value
-              TextBox4.Text = row.Cells(3).Value
+              TextBox2.Text = row.Cells(1).Value & ""
+              TextBox3.Text = row.Cells(2).Value & ""
+              TextBox4.Text = row.Cells(3).Value & ""
 
               DataGridView1.CurrentCell = row.Cells(0)
 

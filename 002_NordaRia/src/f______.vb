@@ -162,6 +162,8 @@ Public Class f순찰기록수집
             Dim szError As String = ""
 
             Dim MSAcc As New MSACCESS(DB_FILE, "YOUR_DB_PASSWORD")
+            ' Set when a record is not stored; the reader then keeps its records.
+            Dim bSaveFailed As Boolean = False
             Using clsConn As OleDbConnection = MSAcc.GetConnection
                 clsConn.Open()
 
@@ -225,7 +227,8 @@ Public Class f순찰기록수집
                     szLastTag = szCardID
                     szLastTagTime = szRcvTime
 
-                    ' An exception here is swallowed and the loop goes on to the next record.
+                    ' An exception here counts as a record not stored, and the loop goes on to the next
+                    ' record.
                     Try
                         If nDupRecv = False Then
                             nRecvCount += 1
@@ -256,11 +259,13 @@ Public Class f순찰기록수집
 
                             If MSAcc.ExecuteSQL(szSQL, clsConn, szESQL, szError) = False Then
                                 '적용오류
+                                bSaveFailed = True
                             End If
 
                             nRecvEventCount += 1
                         End If
                     Catch ex As Exception
+                        bSaveFailed = True
                     End Try
                     System.Windows.Forms.Application.DoEvents()
                 Next
@@ -271,9 +276,9 @@ Public Class f순찰기록수집
 
             System.Windows.Forms.Application.DoEvents()
 
-            ' Reached only after the whole loop has run and the connection has closed, whatever
-            ' ExecuteSQL returned for each record.
-            pDeviceComm.순찰기록삭제()
+            ' Reached only after the whole loop has run and the connection has closed, and only
+            ' when every record was stored.
+            If Not bSaveFailed Then pDeviceComm.순찰기록삭제()
 
             System.Windows.Forms.Application.DoEvents()
         End If

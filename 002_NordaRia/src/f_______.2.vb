@@ -220,6 +220,8 @@ Public Class f데이터서버백업
                 ftpClient.upload(szPath)
                 ftpClient.close()
             Catch ex As Exception
+                ' Not uploaded: the server is not told that the backup completed.
+                bResult2 = False
                 ftpClient.close()
             End Try
             If bResult2 Then

@@ -88,9 +88,9 @@ Public Class f순찰리더기등록
         Dim szRemark As String = TextBox4.Text
         Dim szDeviceID As String = TextBox6.Text
 
-        ' This compares text, not numbers. It works because the ID is padded to three digits, so
-        ' "042" sorts between "001" and "255".
-        If szNID < "001" Or szNID > "255" Then
+        ' Compared as a number: an ID of 1000 or more has four digits and would sort below "255" as
+        ' text.
+        If Val(szNID) < 1 Or Val(szNID) > 255 Then
             MsgBox("순찰리더기ID는 001부터 255까지 가능합니다.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "저장실패")
             TextBox5.Text = ""
             TextBox5.Focus()
@@ -140,7 +140,7 @@ Public Class f순찰리더기등록
         Dim szAdmin2 As String = TextBox3.Text
         Dim szRemark As String = TextBox4.Text
 
-        If szNID < "001" Or szNID > "255" Then
+        If Val(szNID) < 1 Or Val(szNID) > 255 Then
             MsgBox("순찰리더기ID는 001부터 255까지 가능합니다.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "저장실패")
             TextBox5.Text = ""
             TextBox5.Focus()
@@ -151,7 +151,7 @@ Public Class f순찰리더기등록
         Dim szSQL As String = String.Format("SELECT COUNT(*) FROM TBPATROLMC WHERE PT_NID = '{0}'", szNID)
         Dim iCount As Integer = Val(DBMgt.GetDataValue(szSQL) & "")
         If iCount = 0 Then
-            MsgBox("등록된 순찰리더기ID가 아닙니다.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.Information, "삭제실패")
+            MsgBox("등록된 순찰리더기ID가 아닙니다.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "삭제실패")
             Exit Sub
         End If
 

@@ -49,7 +49,7 @@ Public Class frmExportExcel
     End Function
     ''' <summary>
     ''' The existing file is loaded first so other keys survive the rewrite. The result is that of
-    ''' SetKeyValue; an exception from Save is caught and leaves it unchanged.
+    ''' SetKeyValue, or False when Save throws.
     ''' </summary>
     Public Function SetConfigValue(ByVal szSection As String, ByVal szKey As String, ByVal szValue As String) As Boolean
 
@@ -68,7 +68,7 @@ Public Class frmExportExcel
             df.Save(szConfigFile)
 
         Catch ex As Exception
-
+            bRes = False
         End Try
 
         Return bRes
@@ -165,6 +165,9 @@ Public Class frmExportExcel
         pSaveFile.FileName = Me.m_szTitle
         If pSaveFile.ShowDialog() = Windows.Forms.DialogResult.OK Then
             SaveFileName = pSaveFile.FileName
+        Else
+            ' Cancel: nothing is exported or saved, and the form stays open.
+            Exit Sub
         End If
 
         ' The form is disabled while exporting because the row loops call Application.DoEvents.
@@ -480,11 +483,10 @@ Public Class frmExportExcel
             MsgBox("엑셀저장 완료!!!", MsgBoxStyle.OkOnly, "엑셀저장")
 
         Catch ex As Exception
-
+            MsgBox("엑셀저장 실패!!!" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "엑셀저장")
         End Try
 
-        ' Errors are swallowed without a message, and the form closes whether or not the file was
-        ' written.
+        ' The form closes whether or not the file was written; a failure has been told above.
         Me.Close()
 
     End Sub
@@ -673,12 +675,11 @@ Public Class frmExportExcel
 
                             Else
 
-                                ' A multi-line cell must hold at least nLineCount lines. Lines
-                                ' past nLineCount are dropped. Fewer lines raise an index error
-                                ' that the inner Try catches, and that ends the data loop for the
-                                ' rest of the grid.
+                                ' Lines past nLineCount are dropped; a cell with fewer lines
+                                ' leaves the rows below them empty.
+                                If szArray.Length < nLineCount Then ReDim Preserve szArray(nLineCount - 1)
                                 For j As Integer = 0 To nLineCount - 1
-                                    szArray(j) = szArray(j).Replace(vbCr, "")
+                                    szArray(j) = (szArray(j) & "").Replace(vbCr, "")
                                     szArray(j) = szArray(j).Replace(vbLf, "")
 
                                     pExcel.setText(nRow + j, colCnt, If(szArray(j), ""))
@@ -722,7 +723,7 @@ Public Class frmExportExcel
             MsgBox("엑셀저장 완료!!!", MsgBoxStyle.OkOnly, "엑셀저장")
 
         Catch ex As Exception
-
+            MsgBox("엑셀저장 실패!!!" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "엑셀저장")
         End Try
 
         Me.Close()
@@ -860,7 +861,7 @@ Public Class frmExportExcel
             MsgBox("엑셀저장 완료!!!", MsgBoxStyle.OkOnly, "엑셀저장")
 
         Catch ex As Exception
-
+            MsgBox("엑셀저장 실패!!!" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "엑셀저장")
         End Try
 
         Me.Close()

@@ -45,6 +45,7 @@ Module modINIFile
             SetConfigValue = objConfigFile.SetKeyValue(szSection, szKey, szValue)
             objConfigFile.Save(CONFIG_FILE)
         Catch ex As Exception
+            SetConfigValue = False
         End Try
     End Function
 End Module
