@@ -49,7 +49,8 @@ Public Class ASyncClientSocket
             End Try
 
             Try
-                If client.Connected = True Then client.Close()
+                ' Closed whether or not it got connected (a failed or pending attempt too).
+                client.Close()
                 client = Nothing
             Catch ex As Exception
                 Debug.Print(ex.ToString)

@@ -152,7 +152,13 @@ Public Class LoginForm1
                     reader = New System.IO.BinaryReader(sReceiveStream)
 
 
-                    writer.Write(reader.ReadBytes(CInt(myHttpWebResponse.ContentLength)))
+                    ' A response without Content-Length (-1) is read to its end.
+                    If myHttpWebResponse.ContentLength >= 0 Then
+                        writer.Write(reader.ReadBytes(CInt(myHttpWebResponse.ContentLength)))
+                    Else
+                        sReceiveStream.CopyTo(ms)
+                    End If
+                    myHttpWebResponse.Close()
 
                     ms.Position = 0
                     Dim bm As Bitmap
@@ -228,7 +234,13 @@ Public Class LoginForm1
                     reader = New System.IO.BinaryReader(sReceiveStream)
 
 
-                    writer.Write(reader.ReadBytes(CInt(myHttpWebResponse.ContentLength)))
+                    ' A response without Content-Length (-1) is read to its end.
+                    If myHttpWebResponse.ContentLength >= 0 Then
+                        writer.Write(reader.ReadBytes(CInt(myHttpWebResponse.ContentLength)))
+                    Else
+                        sReceiveStream.CopyTo(ms)
+                    End If
+                    myHttpWebResponse.Close()
 
                     ms.Position = 0
                     Dim bm As Bitmap

@@ -34,10 +34,12 @@ Partial Public Class VSImageButton
                 Dim rectFill As New Drawing.Rectangle(0, 0, Width, Height)
                 Dim brFill As New Drawing.SolidBrush(SelectedColor)
                 gr.FillRectangle(brFill, rectFill)
+                brFill.Dispose()
             ElseIf Not HoverColor.Equals(Drawing.Color.Empty) Then
                 Dim rectFill As New Drawing.Rectangle(0, 0, Width, Height)
                 Dim brFill As New Drawing.SolidBrush(HoverColor)
                 gr.FillRectangle(brFill, rectFill)
+                brFill.Dispose()
             End If
             ' A selected button never uses the hover image or hover fore color, even under the
             ' mouse.
@@ -48,6 +50,7 @@ Partial Public Class VSImageButton
             Dim rectFill As New Drawing.Rectangle(0, 0, Width, Height)
             Dim brFill As New Drawing.SolidBrush(SelectedColor)
             gr.FillRectangle(brFill, rectFill)
+            brFill.Dispose()
         End If
 
         ' Layout size comes only from HoverImage or Image; with neither set the height stays 0 and
@@ -165,14 +168,21 @@ Partial Public Class VSImageButton
 
         ' HoverForeColor applies only while hovering an unselected button; Empty falls back to
         ' ForeColor.
+        ' Each brush is released once the text is drawn.
         If _HasFocus AndAlso Not Selected Then
             If Not HoverForeColor.Equals(Drawing.Color.Empty) Then
-                gr.DrawString(Text, Font, New Drawing.SolidBrush(HoverForeColor), ptText)
+                Using brText As New Drawing.SolidBrush(HoverForeColor)
+                    gr.DrawString(Text, Font, brText, ptText)
+                End Using
             Else
-                gr.DrawString(Text, Font, New Drawing.SolidBrush(ForeColor), ptText)
+                Using brText As New Drawing.SolidBrush(ForeColor)
+                    gr.DrawString(Text, Font, brText, ptText)
+                End Using
             End If
         Else
-            gr.DrawString(Text, Font, New Drawing.SolidBrush(ForeColor), ptText)
+            Using brText As New Drawing.SolidBrush(ForeColor)
+                gr.DrawString(Text, Font, brText, ptText)
+            End Using
         End If
 
         ' The border is drawn last so it lies over the fill and image; an Empty BorderColor

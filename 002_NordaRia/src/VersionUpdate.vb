@@ -160,14 +160,20 @@ Public Class VersionUpdate
                         Application.DoEvents()
                         Dim sFileName As String = System.IO.Path.GetFileName(sFile)
                         If sFileName <> sZipFileName Then
+                            Dim sTargetFile As String = String.Format("{0}\{1}", sApplicationDirectoryPath, sFileName)
                             Try
-                                Dim sTargetFile As String = String.Format("{0}\{1}", sApplicationDirectoryPath, sFileName)
                                 If System.IO.File.Exists(sTargetFile) Then
                                     Dim sOldVersionFile As String = sTargetFile & "_OLDVERSIONFILE"
                                     System.IO.File.Move(sTargetFile, sOldVersionFile)
                                 End If
                                 System.IO.File.Move(sFile, sTargetFile)
                             Catch ex As Exception
+                                ' Not put in place: the old file goes back and the update is not
+                                ' reported as done.
+                                If Not System.IO.File.Exists(sTargetFile) AndAlso System.IO.File.Exists(sTargetFile & "_OLDVERSIONFILE") Then
+                                    System.IO.File.Move(sTargetFile & "_OLDVERSIONFILE", sTargetFile)
+                                End If
+                                bRet = False
                             End Try
                         End If
                     Next
@@ -178,6 +184,8 @@ Public Class VersionUpdate
                 MsgBox("프로그램이 업그레이드되었습니다." & vbCrLf & vbCrLf & "확인을 클릭하시면 종료합니다.", MsgBoxStyle.Information, "업그레이드 알림")
             End If
         Catch ex As Exception
+            ' For example a corrupt archive: nothing was put in place.
+            bRet = False
         End Try
         Return bRet
     End Function

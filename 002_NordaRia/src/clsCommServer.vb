@@ -209,7 +209,8 @@ Public Class clsCommServer
 
         End If
 
-        Timer_Check.Start()
+        ' ServiceStop clears pClientSocket: a tick still running then leaves the timer stopped.
+        If pClientSocket IsNot Nothing Then Timer_Check.Start()
     End Sub
 
     Private Function SendMessage(ByVal szData As String) As Integer

@@ -201,8 +201,12 @@ Public Class f메인화면
                 Conn = New OleDbConnection(dbsource)
                 Comm = New OleDbCommand(szSQL, Conn)
                 Conn.Open()
-                Comm.ExecuteNonQuery()
-                Conn.Close()
+                ' Closed even when the change fails, so later opens are not refused.
+                Try
+                    Comm.ExecuteNonQuery()
+                Finally
+                    Conn.Close()
+                End Try
 
             Catch ex As Exception
 
@@ -228,8 +232,11 @@ Public Class f메인화면
                     Conn = New OleDbConnection(dbsource)
                     Comm = New OleDbCommand(szSQL, Conn)
                     Conn.Open()
-                    Comm.ExecuteNonQuery()
-                    Conn.Close()
+                    Try
+                        Comm.ExecuteNonQuery()
+                    Finally
+                        Conn.Close()
+                    End Try
 
                 Catch ex As Exception
 
@@ -252,7 +259,7 @@ Public Class f메인화면
         ' One open connection is shared by every step below and closed when the Using block ends.
         Using Conn As OleDbConnection = pDb.GetConnection
             Conn.Open()
-            szSQL = "SELECT COUNT(*) FORM TBCONFIG"
+            szSQL = "SELECT COUNT(*) FROM TBCONFIG"
             Dim nCount As Integer = Val(pDb.GetDataValue(szSQL, 0, Conn) & "")
 
             ' When the query returns nothing, Val gives 0 and the CREATE TABLE runs.

@@ -216,6 +216,7 @@ Public Class f순찰보고서
             .ExportToString(sTitle, sCondition, DataGridView1)
             ' The dialog is modal, so the cursor here is reset only after it closes.
             .ShowDialog()
+            .Dispose()
         End With
 
         Me.Cursor = Cursors.Arrow
@@ -243,11 +244,13 @@ Public Class f순찰보고서
 
             ' Date, time and device (CRD_RDR) together identify the record passed to the edit
             ' form.
-            Dim dr As DialogResult = New f순찰기록수정 With {
+            Dim fEdit As New f순찰기록수정 With {
                 .szDate = szDate,
                 .szTime = szTime,
                 .szDevice = szDevice
-            }.ShowDialog
+            }
+            Dim dr As DialogResult = fEdit.ShowDialog
+            fEdit.Dispose()
 
             If dr = Windows.Forms.DialogResult.OK Then
                 ' The re-search reuses the current criteria and the Grant_Search check. If the
@@ -831,6 +834,7 @@ Public Class f순찰보고서
         Me.Cursor = Cursors.Arrow
 
         oReport.ShowDialog()
+        oReport.Dispose()
 
     End Sub
 End Class

@@ -167,7 +167,7 @@ Public Class f순찰자등록
         Dim nCnt As Integer = Val(ms.GetDataValue(szSQL, 0, Nothing, Nothing) & "")
 
         If nCnt = 0 Then
-            MsgBox("등록된 순찰자ID가 아닙니다.", MsgBoxStyle.Information + MsgBoxStyle.Critical + MsgBoxStyle.Question, "삭제실패")
+            MsgBox("등록된 순찰자ID가 아닙니다.", MsgBoxStyle.Exclamation, "삭제실패")
             Exit Sub
         End If
 
@@ -197,7 +197,7 @@ Public Class f순찰자등록
             frm.ExportToString(szTitle, arrCustomMargin, DataGridView1)
             frm.ShowDialog()
         Catch ex As Exception
-
+            MsgBox("엑셀저장 실패!!!" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "엑셀저장")
         End Try
 
         ' Placed after the Try so the cursor is reset even when the export throws.
@@ -291,9 +291,9 @@ Public Class f순찰자등록
                     For Each dgr As DataGridViewRow In DataGridView1.Rows
                         ' Column 0 is the ID column from the SELECT order.
                         If dgr.Cells(0).Value = TextBox1.Text Then
-                            TextBox2.Text = dgr.Cells(1).Value
-                            TextBox3.Text = dgr.Cells(2).Value
-                            TextBox4.Text = dgr.Cells(3).Value
+                            TextBox2.Text = dgr.Cells(1).Value & ""
+                            TextBox3.Text = dgr.Cells(2).Value & ""
+                            TextBox4.Text = dgr.Cells(3).Value & ""
                             DataGridView1.CurrentCell = dgr.Cells(0)
                             Exit For
                         End If

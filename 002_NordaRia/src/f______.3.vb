@@ -176,7 +176,7 @@ Public Class f순찰지점등록
       frmExcel.ExportToString(strTitle, Head, DataGridView1)
       frmExcel.ShowDialog()
     Catch ex As Exception
-
+      MsgBox("엑셀저장 실패!!!" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "엑셀저장")
     End Try
     ' This sits after the Try block so the cursor is restored even when the export throws.
     Me.Cursor = Cursors.Arrow

@@ -263,7 +263,8 @@ Module modRemoteBackup
             Dim szIP As String = GetIPAddress(szAddress)
             Dim pingSender As Ping = New Ping()
             Dim reply As PingReply
-            reply = pingSender.Send(szIP, 5)
+            ' Milliseconds: 1 s leaves room for an ordinary internet round trip.
+            reply = pingSender.Send(szIP, 1000)
             If reply.Status = IPStatus.Success Then
                 bResult = True
             End If

@@ -71,6 +71,11 @@ Public Class f시간별순찰보고서
         ' The ORDER BY keeps all hours of one point next to each other. The loop relies on this,
         ' because it starts a new grid row only when the point name changes.
         Using dt As DataTable = ms.GetDataTable(sql, err, oDR)
+            ' A failed query (a locked or missing database) is told, not shown as an empty report.
+            If err <> "" Then
+                MsgBox(err, MsgBoxStyle.Exclamation, "알림")
+                Exit Sub
+            End If
             Dim nopoint As String = ""
             Dim ridx As Integer = 0
             For Each dr As DataRow In dt.Rows

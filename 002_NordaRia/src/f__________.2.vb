@@ -9,12 +9,12 @@ Public Class f데이터베이스경로지정
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim ofdDB As New OpenFileDialog
         With ofdDB
-            .InitialDirectory = DB_FILE
+            .InitialDirectory = Path.GetDirectoryName(DB_FILE)
             .Filter = "데이터베이스 파일 (*.mdb)|*.mdb"
             .FilterIndex = 1
             .Title = "데이터베이스 파일 선택"
             .AddExtension = True
-            .DefaultExt = "csv"
+            .DefaultExt = "mdb"
             .RestoreDirectory = True
             ' A file name that does not exist can be picked here; the save button rejects it
             ' later.

@@ -22,7 +22,9 @@ Module modSystemDeviceList
                             Exit For
                         End If
                     Next
+                    cSerialKey.Close()
                 End If
+                cDeviceMapKey.Close()
             End If
         Catch ex As Exception
 
@@ -35,12 +37,15 @@ Module modSystemDeviceList
 
                 Dim cMainkey As RegistryKey = Registry.LocalMachine.OpenSubKey(cKeyPath2)
                 For Each cSubKey As String In cMainkey.GetSubKeyNames
-                    ' A subkey that fails to open or read skips only that entry.
+                    ' A subkey that fails to open or read skips only that entry. It is opened once and
+                    ' closed after reading.
                     Try
-                        Dim cDisplayName As String = CStr(Registry.LocalMachine.OpenSubKey(cKeyPath2 & cSubKey & "\").GetValue("DisplayName"))
-                        Dim cDescription As String = CStr(Registry.LocalMachine.OpenSubKey(cKeyPath2 & cSubKey & "\").GetValue("Description"))
-                        Dim cComments As String = CStr(Registry.LocalMachine.OpenSubKey(cKeyPath2 & cSubKey & "\").GetValue("Comments"))
-                        Dim cKeyList As String() = Registry.LocalMachine.OpenSubKey(cKeyPath2 & cSubKey & "\").GetValueNames
+                        Dim cEntryKey As RegistryKey = Registry.LocalMachine.OpenSubKey(cKeyPath2 & cSubKey & "\")
+                        Dim cDisplayName As String = CStr(cEntryKey.GetValue("DisplayName"))
+                        Dim cDescription As String = CStr(cEntryKey.GetValue("Description"))
+                        Dim cComments As String = CStr(cEntryKey.GetValue("Comments"))
+                        Dim cKeyList As String() = cEntryKey.GetValueNames
+                        cEntryKey.Close()
 
                         If Not cDisplayName Is Nothing Then
                             If cDisplayName.IndexOf("PL-2303") >= 0 Then
@@ -53,6 +58,7 @@ Module modSystemDeviceList
 
                     End Try
                 Next
+                cMainkey.Close()
 
             Catch ex As Exception
 
