@@ -190,8 +190,9 @@ Partial Public Class VSImageButton
         ' bottom edges inside the client area.
         If Border Then
             If Not BorderColor.Equals(Drawing.Color.Empty) Then
-                Dim penBorder As New Drawing.Pen(New Drawing.SolidBrush(_BorderColor), BorderWidth)
-                gr.DrawRectangle(penBorder, New Drawing.Rectangle(0, 0, Width - 1, Height - 1))
+                Using penBorder As New Drawing.Pen(_BorderColor, BorderWidth)
+                    gr.DrawRectangle(penBorder, New Drawing.Rectangle(0, 0, Width - 1, Height - 1))
+                End Using
             End If
         End If
     End Sub
@@ -298,6 +299,9 @@ Handles HoverTimer.Elapsed
                     Invalidate()
                 End If
             Catch ex As Exception
+                ' For example a disposed control: the hover ends and polling stops.
+                HoverTimer.Stop()
+                _HasFocus = False
             End Try
         End If
     End Sub

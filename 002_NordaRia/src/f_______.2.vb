@@ -79,10 +79,11 @@ Public Class f데이터서버백업
         IO.File.Copy(DB_FILE, szBackupFile)
         Dim szZipFileName As String = String.Format("{0}\{1}_{2}.zip", szPath, Val(SiteID & "").ToString("0000000000"), Format(Now, "yyyyMMdd_HHmmss"))
 
-        Dim SaveZipFile As New ZipFile(Encoding.UTF8)
-        SaveZipFile.AddItem(szBackupFile)
-        AddHandler SaveZipFile.SaveProgress, New EventHandler(Of SaveProgressEventArgs)(AddressOf SaveProgress)
-        SaveZipFile.Save(szZipFileName)
+        Using SaveZipFile As New ZipFile(Encoding.UTF8)
+            SaveZipFile.AddItem(szBackupFile)
+            AddHandler SaveZipFile.SaveProgress, New EventHandler(Of SaveProgressEventArgs)(AddressOf SaveProgress)
+            SaveZipFile.Save(szZipFileName)
+        End Using
 
         If IO.File.Exists(szZipFileName) Then
             UploadFile(SiteID, szZipFileName)

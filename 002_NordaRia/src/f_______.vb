@@ -186,11 +186,10 @@ Public Class f순찰리더기등록
             frmExcel.ExportToString(Title, szData, DataGridView1)
             frmExcel.ShowDialog()
         Catch ex As Exception
-
+            MsgBox("엑셀저장 실패!!!" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "엑셀저장")
         End Try
 
-        ' This line is still reached when the export throws, because the empty Catch ends
-        ' normally.
+        ' This line is still reached when the export throws, because the Catch ends normally.
         Cursor = Cursors.Arrow
     End Sub
 
