@@ -8,7 +8,7 @@ Public Class Encryption
         Dim Result As String = ""
         Try
             Dim EncryptedData As Byte()
-            Dim RijndaelIV As Byte()
+            Dim Salt As Byte()
             Dim Tick As Date = New Date(TimeTick)
             Dim sKey As String = Tick.Year.ToString.Substring(0, 2) & _
                                  Tick.Month.ToString & _
@@ -16,30 +16,30 @@ Public Class Encryption
                                  Tick.Second.ToString
             Dim Rijndael As New RijndaelManaged()
             Dim PlainText As Byte() = System.Text.Encoding.Unicode.GetBytes(InputText)
-            Dim s1 As String = Format(Tick, "yyyyMMdd")
-            Dim a1 As Byte() = System.Text.Encoding.ASCII.GetBytes(s1)
+            Dim sDate As String = Format(Tick, "yyyyMMdd")
+            Dim DateBytes As Byte() = System.Text.Encoding.ASCII.GetBytes(sDate)
 
             ' Create an array of Salts
-            ReDim RijndaelIV(7)
-            RijndaelIV(0) = a1(0)
-            RijndaelIV(1) = a1(1)
-            RijndaelIV(2) = a1(2)
-            RijndaelIV(3) = a1(3)
+            ReDim Salt(7)
+            Salt(0) = DateBytes(0)
+            Salt(1) = DateBytes(1)
+            Salt(2) = DateBytes(2)
+            Salt(3) = DateBytes(3)
 
-            RijndaelIV(4) = a1(4)
-            RijndaelIV(5) = a1(5)
-            RijndaelIV(6) = a1(6)
-            RijndaelIV(7) = a1(7)
+            Salt(4) = DateBytes(4)
+            Salt(5) = DateBytes(5)
+            Salt(6) = DateBytes(6)
+            Salt(7) = DateBytes(7)
 
             Dim i As Integer
             Dim nValue As Long
 
-            For i = 0 To RijndaelIV.Length - 1
-                nValue = RijndaelIV(i) * (i + 1)
-                RijndaelIV(i) = CByte(nValue Mod 256)
+            For i = 0 To Salt.Length - 1
+                nValue = Salt(i) * (i + 1)
+                Salt(i) = CByte(nValue Mod 256)
             Next
 
-            Dim DerivedPassword As Rfc2898DeriveBytes = New Rfc2898DeriveBytes(sKey, RijndaelIV)
+            Dim DerivedPassword As Rfc2898DeriveBytes = New Rfc2898DeriveBytes(sKey, Salt)
 
             ' Create a encryptor from the existing SecretKey bytes.
             ' We use 32 bytes (SymmetricKey - 256 bits, BlockSize - 128 bits) for the secret key
@@ -80,7 +80,7 @@ Public Class Encryption
     Public Function DecryptString(ByVal InputText As String, ByVal TimeTick As Long) As String
         Dim Result As String = ""
         Try
-            Dim RijndaelIV As Byte()
+            Dim Salt As Byte()
             Dim Tick As Date = New Date(TimeTick)
             Dim sKey As String = Tick.Year.ToString.Substring(0, 2) & _
                                  Tick.Month.ToString & _
@@ -89,30 +89,30 @@ Public Class Encryption
             Dim Rijndael As New RijndaelManaged()
             Dim ciphertext As Byte() = _
               Convert.FromBase64String(InputText)
-            Dim s1 As String = Format(Tick, "yyyyMMdd")
-            Dim a1 As Byte() = System.Text.Encoding.ASCII.GetBytes(s1)
+            Dim sDate As String = Format(Tick, "yyyyMMdd")
+            Dim DateBytes As Byte() = System.Text.Encoding.ASCII.GetBytes(sDate)
 
             ' Create an array of Salts
-            ReDim RijndaelIV(7)
-            RijndaelIV(0) = a1(0)
-            RijndaelIV(1) = a1(1)
-            RijndaelIV(2) = a1(2)
-            RijndaelIV(3) = a1(3)
+            ReDim Salt(7)
+            Salt(0) = DateBytes(0)
+            Salt(1) = DateBytes(1)
+            Salt(2) = DateBytes(2)
+            Salt(3) = DateBytes(3)
 
-            RijndaelIV(4) = a1(4)
-            RijndaelIV(5) = a1(5)
-            RijndaelIV(6) = a1(6)
-            RijndaelIV(7) = a1(7)
+            Salt(4) = DateBytes(4)
+            Salt(5) = DateBytes(5)
+            Salt(6) = DateBytes(6)
+            Salt(7) = DateBytes(7)
 
             Dim i As Integer
             Dim nValue As Long
 
-            For i = 0 To RijndaelIV.Length - 1
-                nValue = RijndaelIV(i) * (i + 1)
-                RijndaelIV(i) = CByte(nValue Mod 256)
+            For i = 0 To Salt.Length - 1
+                nValue = Salt(i) * (i + 1)
+                Salt(i) = CByte(nValue Mod 256)
             Next
 
-            Dim DerivedPassword As Rfc2898DeriveBytes = New Rfc2898DeriveBytes(sKey, RijndaelIV)
+            Dim DerivedPassword As Rfc2898DeriveBytes = New Rfc2898DeriveBytes(sKey, Salt)
 
             ' Create a decryptor from the existing SecretKey bytes.
             Dim decryptor As _
@@ -130,20 +130,20 @@ Public Class Encryption
 
             ' Read the decrypted data out of the crypto stream
             ' and place it into a byte array.
-            Dim decryptedckt As Byte() = _
+            Dim DecryptedData As Byte() = _
                 New Byte(ciphertext.Length) {}
 
             Dim decryptedByteCount As Integer = _
-              cryptoStream.Read(decryptedckt, _
+              cryptoStream.Read(DecryptedData, _
                                 0, _
-                                decryptedckt.Length)
+                                DecryptedData.Length)
 
             ' Close both streams.
             memoryStream.Close()
             cryptoStream.Close()
 
             ' Convert decrypted data into a string.
-            Result = Encoding.Unicode.GetString(decryptedckt, _
+            Result = Encoding.Unicode.GetString(DecryptedData, _
                                               0, _
                                               decryptedByteCount)
         Catch ex As Exception
