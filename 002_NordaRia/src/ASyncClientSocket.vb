@@ -9,7 +9,7 @@ Public Class ASyncClientSocket
         Connected
         DisConnected
     End Enum
-    Private CONNECTION_STATUS As New ConnectionStatus_Define
+    Private CONNECTION_STATUS As ConnectionStatus_Define = ConnectionStatus_Define.None
     Public LAST_RECEIVE_TIME As DateTime = Now()
     Public TIMEOUT_LIMIT As Integer = 60
     '--------------------------------------------------'
@@ -64,10 +64,10 @@ Public Class ASyncClientSocket
         ' IP주소 문자열로 된 방식 
         Dim ipaddr As System.Net.IPAddress = System.Net.IPAddress.Parse(szRemoteAddress)
 
-        Dim localEP As System.Net.IPEndPoint = New Net.IPEndPoint(ipaddr, CInt(lngPort))
+        Dim remoteEP As System.Net.IPEndPoint = New Net.IPEndPoint(ipaddr, CInt(lngPort))
         ' sckConnected runs on a thread-pool thread. Connected, DataArrived and DisConnected are
         ' then raised on that thread, so UI handlers must marshal to the form thread.
-        Me.client.BeginConnect(localEP, AddressOf sckConnected, Nothing)
+        Me.client.BeginConnect(remoteEP, AddressOf sckConnected, Nothing)
     End Sub
 
     Sub sckDisconnect()
@@ -128,12 +128,12 @@ Public Class ASyncClientSocket
     End Sub
 
     ''' <summary>
-    ''' idx is the number of bytes to send, starting at offset 0. If the send cannot be started,
+    ''' nLength is the number of bytes to send, starting at offset 0. If the send cannot be started,
     ''' that is reported as DisConnected.
     ''' </summary>
-    Sub sckSend(ByVal Data As Byte(), ByVal idx As Long)
+    Sub sckSend(ByVal Data As Byte(), ByVal nLength As Long)
         Try
-            client.BeginSend(Data, 0, CInt(idx), Net.Sockets.SocketFlags.None, AddressOf sckSendComplete, Nothing)
+            client.BeginSend(Data, 0, CInt(nLength), Net.Sockets.SocketFlags.None, AddressOf sckSendComplete, Nothing)
         Catch ex As Exception
             RaiseEvent DisConnected(Me)
         End Try

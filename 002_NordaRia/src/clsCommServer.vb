@@ -97,19 +97,19 @@ Public Class clsCommServer
 
 
                     ' header
-                    Dim nPayloadLength As Integer = btRecvBuffer(1) * 256 + btRecvBuffer(2)
-                    If nPayloadLength >= btRecvBuffer.Length Then
+                    Dim nTickLength As Integer = btRecvBuffer(1) * 256 + btRecvBuffer(2)
+                    If nTickLength >= btRecvBuffer.Length Then
                         nRecvBufferLength = 0
                         Array.Clear(btRecvBuffer, 0, btRecvBuffer.Length)
                         Exit Sub
                     End If
                     ' Trailer                    
-                    If nRecvBufferLength > 3 + nPayloadLength + 2 Then
+                    If nRecvBufferLength > 3 + nTickLength + 2 Then
 
-                        Dim nMessageLength As Integer = btRecvBuffer(nPayloadLength + 3) * 256 + btRecvBuffer(nPayloadLength + 4)
+                        Dim nPacketLength As Integer = btRecvBuffer(nTickLength + 3) * 256 + btRecvBuffer(nTickLength + 4)
                         ' For example, an 18-byte tick and a 40-byte packet give 3+18+2+40+1+1 =
                         ' 65 bytes.
-                        Dim nTotalLength As Integer = 3 + nPayloadLength + 2 + nMessageLength + 1 + 1
+                        Dim nTotalLength As Integer = 3 + nTickLength + 2 + nPacketLength + 1 + 1
                         If nRecvBufferLength >= nTotalLength Then
                             If btRecvBuffer(nRecvBufferLength - 1) = ETX Then
                                 ' This is updated whenever a full frame ends in ETX, even if its
@@ -119,8 +119,8 @@ Public Class clsCommServer
                                 Dim btCalcCheckSum As Byte = CalcCheckSum(btRecvBuffer, 1, nRecvBufferLength - 3)
 
                                 If btCheckSum = btCalcCheckSum Then
-                                    Dim szTick As String = System.Text.ASCIIEncoding.ASCII.GetString(btRecvBuffer, 3, nPayloadLength)
-                                    Dim szPacket As String = System.Text.ASCIIEncoding.ASCII.GetString(btRecvBuffer, 3 + nPayloadLength + 2, nMessageLength)
+                                    Dim szTick As String = System.Text.ASCIIEncoding.ASCII.GetString(btRecvBuffer, 3, nTickLength)
+                                    Dim szPacket As String = System.Text.ASCIIEncoding.ASCII.GetString(btRecvBuffer, 3 + nTickLength + 2, nPacketLength)
                                     ' The packet is decrypted with the sender's tick value taken
                                     ' from the frame header.
                                     Dim szMessage As String = pEncrypt.DecryptString(szPacket, Val(szTick))
@@ -215,11 +215,11 @@ Public Class clsCommServer
 
     Private Function SendMessage(ByVal szData As String) As Integer
         Dim nRet As Integer = 0
-        Dim mTick As Long = Now.Ticks
-        Dim szTick As String = mTick.ToString
+        Dim nTick As Long = Now.Ticks
+        Dim szTick As String = nTick.ToString
         Dim btTick() As Byte = System.Text.ASCIIEncoding.ASCII.GetBytes(szTick)
 
-        Dim packet As String = pEncrypt.EncryptString(szData, mTick)
+        Dim packet As String = pEncrypt.EncryptString(szData, nTick)
         Dim btPacket() As Byte = System.Text.ASCIIEncoding.ASCII.GetBytes(packet)
         Dim btMsg(1024 * 10) As Byte
         Dim nPos As Integer = 0

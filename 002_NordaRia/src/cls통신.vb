@@ -7,7 +7,7 @@ Public Class cls통신
     Public Property DevicePath As String = ""
     Private WithEvents pTimer As New Timers.Timer
     Public Property IsDeviceConnect As Boolean = False
-    Dim _Timer As Boolean = False
+    Dim _IsPolling As Boolean = False
 
     Public Function DeviceConnect(bConnect As Boolean) As Boolean
 
@@ -29,8 +29,8 @@ Public Class cls통신
     Private Sub pTimer_Elapsed(sender As Object, e As Timers.ElapsedEventArgs) Handles pTimer.Elapsed
         ' Timers.Timer raises Elapsed on pool threads, so a tick that fires while the previous one
         ' is still polling is skipped rather than run in parallel.
-        If _Timer Then Exit Sub
-        _Timer = True
+        If _IsPolling Then Exit Sub
+        _IsPolling = True
 
         Dim strDeviceID As String = ""
         Dim strDevicePath As String = ""
@@ -66,7 +66,7 @@ Public Class cls통신
             End If
         End If
 
-        _Timer = False
+        _IsPolling = False
 
     End Sub
 
@@ -132,13 +132,13 @@ Public Class cls통신
                         For index = 0 To iResult - 1
                             ' On little-endian Windows, bytes 2-3 hold the high word and bytes 0-1
                             ' the low word.
-                            Dim btid() As Byte = CType(BitConverter.GetBytes(st(index).CardID), Byte())
-                            Dim su1 As Integer = BitConverter.ToUInt16(btid, 2)
-                            Dim su2 As Integer = BitConverter.ToUInt16(btid, 0)
+                            Dim btid() As Byte = BitConverter.GetBytes(st(index).CardID)
+                            Dim nHighWord As Integer = BitConverter.ToUInt16(btid, 2)
+                            Dim nLowWord As Integer = BitConverter.ToUInt16(btid, 0)
                             ' The high 16 bits are scaled by 100000 and the low 16 bits added,
                             ' e.g. CardID &H00030007 gives 3 * 100000 + 7 = 300007, shown as
                             ' "0000300007".
-                            Dim dwid As Long = CLng(su1) * 100000 + su2
+                            Dim dwid As Long = CLng(nHighWord) * 100000 + nLowWord
                             Dim strCardID As String = dwid.ToString("0000000000")
 
                             Dim strDT As String = st(index).dt.ToString("yyyy-MM-dd HH:mm:ss")

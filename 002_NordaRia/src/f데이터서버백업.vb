@@ -44,7 +44,7 @@ Public Class f데이터서버백업
             If DevicePingTest(NETWORK_CHECK_ADDRESS) Then
                 Try
                     If BackupServiceCheck() Then
-                        ServerBakcupProcess()
+                        ServerBackupProcess()
                     Else
                         Me.Close()
                     End If
@@ -61,10 +61,10 @@ Public Class f데이터서버백업
     End Sub
 
     Private Sub btnServerBackup_Click(sender As Object, e As EventArgs) Handles btnServerBackup.Click
-        ServerBakcupProcess()
+        ServerBackupProcess()
     End Sub
 
-    Private Sub ServerBakcupProcess()
+    Private Sub ServerBackupProcess()
         If DevicePingTest(NETWORK_CHECK_ADDRESS) = False Then Me.Close() : Exit Sub
 
         Me.ProgressBar1.Value = 0
@@ -132,13 +132,13 @@ Public Class f데이터서버백업
         Dim bResult As Boolean = False
         Dim szCommand As String = "가입확인"
         Dim szSendMessage As String = ""
-        Dim szRecvMessage As String = ""
-        Dim szErrorMessage As String = ""
+        Dim szResCommand As String = ""
+        Dim szResData As String = ""
         Dim CF As New clsCommFunction With {.SiteID = Val(SiteID & "")}
-        If CF.QueryMessage(szCommand, szSendMessage, szRecvMessage, szErrorMessage) Then
+        If CF.QueryMessage(szCommand, szSendMessage, szResCommand, szResData) Then
             Dim ht As New Hashtable
             Try
-                Dim arrRecv As String() = szErrorMessage.Split(New Char() {";"c})
+                Dim arrRecv As String() = szResData.Split(New Char() {";"c})
                 For Each szRecv As String In arrRecv
                     Dim arrData As String() = szRecv.Split(New Char() {"="c})
                     ht(arrData(0)) = arrData(1)
@@ -167,8 +167,8 @@ Public Class f데이터서버백업
 
         Dim szCommand As String = "백업시작"
         Dim szSendMessage As String = ""
-        Dim szRecvMessage As String = ""
-        Dim szErrorMessage As String = ""
+        Dim szResCommand As String = ""
+        Dim szResData As String = ""
         szSendMessage = String.Format("FileName={0}", ZipFileInfo.Name)
         szSendMessage &= String.Format(";DataFileSize={0}", SourceFileInfo.Length)
         szSendMessage &= String.Format(";BackupFileSize={0}", ZipFileInfo.Length)
@@ -176,11 +176,11 @@ Public Class f데이터서버백업
         Dim bResult As Boolean = False
         Dim BackupID As Long = 0
         Dim CF As New clsCommFunction With {.SiteID = Val(SiteID & "")}
-        Dim bQuery As Boolean = CF.QueryMessage(szCommand, szSendMessage, szRecvMessage, szErrorMessage)
+        Dim bQuery As Boolean = CF.QueryMessage(szCommand, szSendMessage, szResCommand, szResData)
         If bQuery Then
             Dim ht As New Hashtable
             Try
-                Dim arrRecv As String() = szErrorMessage.Split(New Char() {";"c})
+                Dim arrRecv As String() = szResData.Split(New Char() {";"c})
                 For Each szRecv As String In arrRecv
                     Dim arrData As String() = szRecv.Split(New Char() {"="c})
                     ht(arrData(0)) = arrData(1)
@@ -229,11 +229,11 @@ Public Class f데이터서버백업
                 Dim CF2 As New clsCommFunction With {.SiteID = Val(SiteID & "")}
                 szCommand = "백업완료"
                 szSendMessage = String.Format("BackupID={0}", BackupID)
-                CF2.QueryMessage(szCommand, szSendMessage, szRecvMessage, szErrorMessage)
+                CF2.QueryMessage(szCommand, szSendMessage, szResCommand, szResData)
                 If bQuery Then
                     Dim ht As New Hashtable
                     Try
-                        Dim arrRecv As String() = szErrorMessage.Split(New Char() {";"c})
+                        Dim arrRecv As String() = szResData.Split(New Char() {";"c})
                         For Each szRecv As String In arrRecv
                             Dim arrData As String() = szRecv.Split(New Char() {"="c})
                             ht(arrData(0)) = arrData(1)
