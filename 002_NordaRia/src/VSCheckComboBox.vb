@@ -18,26 +18,26 @@ Public Class VSCheckComboBox
                 Next
             End If
         Else
-            Dim norm_tf As Boolean = False
+            Dim bIsItemEntry As Boolean = False
 
             For i As Integer = 2 To Me.CheckBoxItems.Count - 1
                 If mycheck.Text = Me.CheckBoxItems(i).Text Then
-                    norm_tf = True
+                    bIsItemEntry = True
                     Exit For
                 End If
             Next
 
             ' Only entries from index 2 count; changing index 0 leaves "all" alone.
-            If norm_tf Then
-                Dim All_tf As Boolean = False
+            If bIsItemEntry Then
+                Dim bAnyChecked As Boolean = False
 
                 For i As Integer = 2 To Me.CheckBoxItems.Count - 1
                     If Me.CheckBoxItems(i).Checked Then
-                        All_tf = True
+                        bAnyChecked = True
                     End If
                 Next
                 ' "All" is checked exactly when no individual entry is.
-                Me.CheckBoxItems(1).Checked = Not All_tf
+                Me.CheckBoxItems(1).Checked = Not bAnyChecked
             End If
 
         End If

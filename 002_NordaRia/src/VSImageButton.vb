@@ -22,14 +22,13 @@ Partial Public Class VSImageButton
         Dim intImageHeight As Integer
         ' The hover area is rebuilt on every paint so it follows the current size; the timer and
         ' MouseMove test the cursor against it.
-        _HoverRectangle = New Drawing.Rectangle
         _HoverRectangle = New Drawing.Rectangle(0, 0, Width, Height)
         Dim szText As Drawing.SizeF
         Dim ptText As Drawing.PointF
 
-        ' _HasFocus tracks mouse hover, not keyboard focus. The selected fill wins over the hover
+        ' _IsHovering: the mouse is over the control. The selected fill wins over the hover
         ' fill, and an Empty HoverColor means no hover fill.
-        If _HasFocus Then
+        If _IsHovering Then
             If Selected Then
                 Dim rectFill As New Drawing.Rectangle(0, 0, Width, Height)
                 Dim brFill As New Drawing.SolidBrush(SelectedColor)
@@ -169,7 +168,7 @@ Partial Public Class VSImageButton
         ' HoverForeColor applies only while hovering an unselected button; Empty falls back to
         ' ForeColor.
         ' Each brush is released once the text is drawn.
-        If _HasFocus AndAlso Not Selected Then
+        If _IsHovering AndAlso Not Selected Then
             If Not HoverForeColor.Equals(Drawing.Color.Empty) Then
                 Using brText As New Drawing.SolidBrush(HoverForeColor)
                     gr.DrawString(Text, Font, brText, ptText)
@@ -270,7 +269,7 @@ Partial Public Class VSImageButton
     Private WithEvents HoverTimer As Timers.Timer
     Public Delegate Sub ButtonHoverTimerCallBack()
     Private Sub ButtonHoverTimer_Elapsed(ByVal sender As Object, _
-ByVal ex As Timers.ElapsedEventArgs) _
+ByVal e As Timers.ElapsedEventArgs) _
 Handles HoverTimer.Elapsed
         ButtonHoverTimer()
     End Sub
@@ -279,8 +278,7 @@ Handles HoverTimer.Elapsed
         ' call is re-run on the UI thread through Invoke before the cursor or control state is
         ' touched.
         If InvokeRequired = True Then
-            Dim txdDel As ButtonHoverTimerCallBack = New ButtonHoverTimerCallBack(AddressOf ButtonHoverTimer)
-            Invoke(txdDel)
+            Invoke(New ButtonHoverTimerCallBack(AddressOf ButtonHoverTimer))
         Else
             Try
                 Dim _Pos As Drawing.Point = PointToClient(Windows.Forms.Cursor.Position)
@@ -294,28 +292,28 @@ Handles HoverTimer.Elapsed
                 ' stops.
                 If Not _HoverRectangle.IntersectsWith(New Drawing.Rectangle(_Pos, New Drawing.Size(1, 1))) Then
                     HoverTimer.Stop()
-                    _HasFocus = False
+                    _IsHovering = False
                     _MouseDown = False
                     Invalidate()
                 End If
             Catch ex As Exception
                 ' For example a disposed control: the hover ends and polling stops.
                 HoverTimer.Stop()
-                _HasFocus = False
+                _IsHovering = False
             End Try
         End If
     End Sub
 
 
-    Private _HasFocus As Boolean
+    Private _IsHovering As Boolean
     Private Sub VSImageButton_MouseMove(ByVal sender As Object, _
         ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         Dim _Pos As New Drawing.Point(e.X, e.Y)
         ' Selected buttons never enter the hover state. The timer is started on each move so
         ' leaving the control is noticed even without further mouse events over it.
         If Not Selected AndAlso _HoverRectangle.IntersectsWith(New Drawing.Rectangle(_Pos, New Drawing.Size(1, 1))) Then
-            If Not _HasFocus Then
-                _HasFocus = True
+            If Not _IsHovering Then
+                _IsHovering = True
                 Invalidate()
             End If
             HoverTimer.Start()
@@ -336,7 +334,7 @@ Handles HoverTimer.Elapsed
             If Value = True And Not Selectable Then Return
             _Selected = Value
             If Value = False Then
-                _HasFocus = False
+                _IsHovering = False
             End If
             Invalidate()
             ' Only selecting unselects the group (when UnselectOtherButtons) and raises
