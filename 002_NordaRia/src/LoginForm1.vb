@@ -291,9 +291,9 @@ Public Class LoginForm1
             Dim db As New CLibrary.MSACCESS(DB_FILE, "<DB_PASSWORD>")
             Dim szPWQuery As String = String.Format("SELECT USERID FROM tbUserId WHERE USERID = '{0}' AND PW = '{1}'", Replace(CStr(ComboBox1.SelectedItem), "'", "''"), Replace(PasswordTextBox.Text, "'", "''"))
 
-            Dim szPW As String = "" & db.GetDataValue(szPWQuery, 0)
+            Dim szUserID As String = "" & db.GetDataValue(szPWQuery, 0)
             ' An empty result is no user: with none selected, "" would equal Nothing.
-            If szPW <> "" And szPW = ComboBox1.SelectedItem Then
+            If szUserID <> "" And szUserID = ComboBox1.SelectedItem Then
                 szPWQuery = String.Format("SELECT PWR1, PWR2, PWR3, PWR4 FROM tbUserId WHERE USERID = '{0}' ", Replace(CStr(ComboBox1.SelectedItem), "'", "''"))
                 Using dt1 As DataTable = db.GetDataTable(szPWQuery)
                     If dt1.Rows.Count > 0 Then
@@ -320,7 +320,7 @@ Public Class LoginForm1
                     End If
                 End Using
 
-                My.Settings.LASTLOGIN = szPW
+                My.Settings.LASTLOGIN = szUserID
                 My.Settings.Save()
 
                 If ADShowToday.Visible = True Then

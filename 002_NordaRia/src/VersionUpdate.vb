@@ -88,7 +88,7 @@ Public Class VersionUpdate
     Private Function UpdateSetup() As Boolean
         Dim bRet As Boolean = False
         Dim sApplicationDirectoryPath As String
-        Dim sAppDirectory As String
+        Dim sUpdateDirectory As String
         'old version file remove
         For Each file As String In My.Computer.FileSystem.GetFiles(My.Application.Info.DirectoryPath)
             Try
@@ -99,10 +99,10 @@ Public Class VersionUpdate
             End Try
 
         Next
-        sApplicationDirectoryPath = String.Format("{0}", My.Application.Info.DirectoryPath)
-        sAppDirectory = String.Format("{0}\Update", My.Application.Info.DirectoryPath)
-        System.IO.Directory.CreateDirectory(sAppDirectory)
-        For Each sOldFile As String In My.Computer.FileSystem.GetFiles(sAppDirectory)
+        sApplicationDirectoryPath = My.Application.Info.DirectoryPath
+        sUpdateDirectory = String.Format("{0}\Update", My.Application.Info.DirectoryPath)
+        System.IO.Directory.CreateDirectory(sUpdateDirectory)
+        For Each sOldFile As String In My.Computer.FileSystem.GetFiles(sUpdateDirectory)
             Try
                 System.IO.File.Delete(sOldFile)
             Catch ex As Exception
@@ -129,7 +129,7 @@ Public Class VersionUpdate
                 Application.DoEvents()
                 Dim sZipFileName As String = String.Format("{0}.zip", UPDATEPROGRAM)
                 Dim sURL As String = String.Format("http://updates.example/update/{0}/{1}", UPDATEPROGRAM, sZipFileName)
-                Dim sLocalZipFile As String = String.Format("{0}\{1}.zip", sAppDirectory, UPDATEPROGRAM)
+                Dim sLocalZipFile As String = String.Format("{0}\{1}.zip", sUpdateDirectory, UPDATEPROGRAM)
                 Try
                     My.Computer.Network.DownloadFile(sURL, sLocalZipFile, "", "", False, 500, True)
                 Catch ex As Exception
@@ -145,12 +145,12 @@ Public Class VersionUpdate
                     Dim sFiles() As String
                     Dim iCount As Integer
                     Using zip As ZipFile = ZipFile.Read(sLocalZipFile)
-                        zip.ExtractAll(sAppDirectory, ExtractExistingFileAction.OverwriteSilently)
+                        zip.ExtractAll(sUpdateDirectory, ExtractExistingFileAction.OverwriteSilently)
                     End Using
                     lStatus2.Text = "완료"
                     Application.DoEvents()
 
-                    sFiles = System.IO.Directory.GetFiles(sAppDirectory)
+                    sFiles = System.IO.Directory.GetFiles(sUpdateDirectory)
                     lStatus3.Text = String.Format("{0} / {1}", 0, sFiles.Length)
                     Application.DoEvents()
                     iCount = 0

@@ -28,14 +28,14 @@ Public Class fADPopup
     Private Sub ADShowToday_CheckedChanged(sender As Object, e As EventArgs) Handles ADShowToday.CheckedChanged
 
         If Me.ADShowToday.Checked = True Then
-            Dim m_dbCLIB4_IN As New CLibrary.MSACCESS(DB_FILE, "YOUR_DB_PASSWORD")
+            Dim db As New CLibrary.MSACCESS(DB_FILE, DB_PWD)
             Dim strQuery As String
             ' Single quotes are doubled because the value sits inside a SQL string literal. A
             ' Nothing ad time is stored as empty.
             strQuery = String.Format("UPDATE TBCONFIG SET CONFIGVALUE = '{0}' WHERE CONFIGID = 'ADTIMEP'", If(szServerADTimeP, "").Replace("'", "''"))
-            m_dbCLIB4_IN.ExecuteSQL(strQuery, Nothing, Nothing)
+            db.ExecuteSQL(strQuery, Nothing, Nothing)
             strQuery = String.Format("UPDATE TBCONFIG SET CONFIGVALUE = '{0}' WHERE CONFIGID = 'ADTIMEPC'", Date.Now.ToString("yyyyMMdd"))
-            m_dbCLIB4_IN.ExecuteSQL(strQuery, Nothing, Nothing)
+            db.ExecuteSQL(strQuery, Nothing, Nothing)
 
             Me.Close()
         End If

@@ -214,8 +214,8 @@ Public Class f메인화면
         Else
             ' Second password, tried only when the empty one fails. A file that opens with it is
             ' re-keyed to DB_PASSWORD.
-            Dim db_new_pass As String = "<old-db-password>"
-            pDb = New CLibrary.MSACCESS(DB_FILE, db_new_pass)
+            Dim db_old_pass As String = "<old-db-password>"
+            pDb = New CLibrary.MSACCESS(DB_FILE, db_old_pass)
             szSQL = "SELECT 1"
             If pDb.GetDataValue(szSQL) & "" = "1" Then
                 '비밀번호를 변경한다
@@ -223,12 +223,12 @@ Public Class f메인화면
                     Dim dbsource As String
                     ' The current password must be in the connection string to open the file, and
                     ' Share Exclusive gives the exclusive open the change requires.
-                    dbsource = String.Format("Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Jet OLEDB:Database Password={1};Mode=Share Exclusive;", DB_FILE, db_new_pass)
+                    dbsource = String.Format("Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Jet OLEDB:Database Password={1};Mode=Share Exclusive;", DB_FILE, db_old_pass)
 
                     Dim Conn As OleDbConnection
                     Dim Comm As OleDbCommand
 
-                    szSQL = String.Format("ALTER DATABASE PASSWORD [{0}] [{1}]", DB_PASSWORD, db_new_pass)
+                    szSQL = String.Format("ALTER DATABASE PASSWORD [{0}] [{1}]", DB_PASSWORD, db_old_pass)
                     Conn = New OleDbConnection(dbsource)
                     Comm = New OleDbCommand(szSQL, Conn)
                     Conn.Open()
@@ -327,7 +327,7 @@ Public Class f메인화면
             szVersion = pDb.GetDataValue(szSQL, 0, Conn) & ""
             If szVersion <= "20150201.003" Then
                 '20150201.003 DB 버전업시
-                szADD = String.Format("ALTER TABLE TBRCVDATA ADD COLUMN PatrolSeq INTEGER")
+                szADD = "ALTER TABLE TBRCVDATA ADD COLUMN PatrolSeq INTEGER"
                 pDb.ExecuteSQL(szADD, Conn)
 
                 szVersion = "20150211.001"
@@ -1380,7 +1380,7 @@ Public Class f메인화면
                 Dim szSQL As String = ""
                 Dim nPoint As Long = 0
                 Dim nMC As Long = 0
-                Dim szSiteID As String = ""
+                Dim szSiteGUID As String = ""
                 Dim nSiteID As Integer = 0
                 Dim nFileSize As Long = 0
                 '점검기 등록수
@@ -1391,7 +1391,7 @@ Public Class f메인화면
                 nPoint = Val(pDb.GetDataValue(szSQL) & "")
                 'SITEGUID
                 szSQL = "SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'SITE_GUID'"
-                szSiteID = pDb.GetDataValue(szSQL) & ""
+                szSiteGUID = pDb.GetDataValue(szSQL) & ""
                 'CmSiteID
                 szSQL = "SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'NORLEREL_BACKUP_SITEID'"
                 nSiteID = Val(pDb.GetDataValue(szSQL) & "")
@@ -1422,7 +1422,7 @@ Public Class f메인화면
                 szMessage &= String.Format(";Value3={0}", nMC)
                 szMessage &= String.Format(";Value4={0}", nPoint)
                 szMessage &= String.Format(";Value5={0}", nFileSize)
-                szMessage &= String.Format(";SITE_GUID={0}", szSiteID)
+                szMessage &= String.Format(";SITE_GUID={0}", szSiteGUID)
                 szMessage &= String.Format(";SiteID={0}", nSiteID)
                 szMessage &= String.Format(";AssemblyName={0}", szAssemblyName)
 
