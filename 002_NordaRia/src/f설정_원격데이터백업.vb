@@ -26,7 +26,7 @@ Public Class f설정_원격데이터백업
         cbSiteName.SelectedIndex = 0
     End Sub
 
-    Private Sub btnAutoRecv_Click(sender As Object, e As EventArgs) Handles btnRemoteBackup.Click
+    Private Sub btnRemoteBackup_Click(sender As Object, e As EventArgs) Handles btnRemoteBackup.Click
         ServiceRequest()
     End Sub
 
@@ -37,7 +37,7 @@ Public Class f설정_원격데이터백업
     End Function
 
     Private Sub ServiceRequest()
-        ' The hyphens are always present, so blank boxes give "--". The emptiness check at 605
+        ' The hyphens are always present, so blank boxes give "--". The emptiness check below
         ' strips them.
         Dim companyNo As String = String.Format("{0}-{1}-{2}", FieldCheck(tbCompanyNo1.Text), FieldCheck(tbCompanyNo2.Text), FieldCheck(tbCompanyNo3.Text))
         Dim companyName As String = FieldCheck(tbCompanyName.Text)

@@ -161,7 +161,7 @@ Public Class f순찰기록수집
             Dim szESQL As String = ""
             Dim szError As String = ""
 
-            Dim MSAcc As New MSACCESS(DB_FILE, "YOUR_DB_PASSWORD")
+            Dim MSAcc As New MSACCESS(DB_FILE, DB_PWD)
             ' Set when a record is not stored; the reader then keeps its records.
             Dim bSaveFailed As Boolean = False
             Using clsConn As OleDbConnection = MSAcc.GetConnection
@@ -205,7 +205,7 @@ Public Class f순찰기록수집
                     ' PATROLSEQ.
                     If szSchedule = "0" Then szSchedule = ""
 
-                    Dim nDupRecv As Boolean = False
+                    Dim bDupRecv As Boolean = False
                     ' Only the immediately preceding record is compared, and a negative gap (an
                     ' earlier time) also counts as a repeat. A time that CDate cannot parse lands
                     ' in the Catch and leaves the record as not a repeat.
@@ -213,9 +213,9 @@ Public Class f순찰기록수집
                         If (szLastTagTime <> "") Then
                             Try
                                 Dim dtLast As DateTime = CDate(szLastTagTime)
-                                Dim dtCurrent As Double = (CDate(szRcvTime) - dtLast).TotalSeconds
-                                If (dtCurrent <= 10) Then
-                                    nDupRecv = True
+                                Dim dGapSeconds As Double = (CDate(szRcvTime) - dtLast).TotalSeconds
+                                If (dGapSeconds <= 10) Then
+                                    bDupRecv = True
                                 End If
                             Catch ex As Exception
                             End Try
@@ -230,7 +230,7 @@ Public Class f순찰기록수집
                     ' An exception here counts as a record not stored, and the loop goes on to the next
                     ' record.
                     Try
-                        If nDupRecv = False Then
+                        If bDupRecv = False Then
                             nRecvCount += 1
                             ' The numerator counts only kept records, so the final value can be
                             ' lower than the total.

@@ -179,11 +179,11 @@ Public Class f순찰리더기등록
         Try
             Dim szData(1, 1) As String
 
-            Dim Title As String = "순찰리더기 등록 정보"
-            Title = GetReportTitle(Title)
+            Dim szTitle As String = "순찰리더기 등록 정보"
+            szTitle = GetReportTitle(szTitle)
 
             Dim frmExcel As New frmExportExcel()
-            frmExcel.ExportToString(Title, szData, DataGridView1)
+            frmExcel.ExportToString(szTitle, szData, DataGridView1)
             frmExcel.ShowDialog()
         Catch ex As Exception
             MsgBox("엑셀저장 실패!!!" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "엑셀저장")

@@ -80,7 +80,7 @@ Public Class f순찰자등록
     ''' Handles btnNew: clearing the ID means the next save inserts unless the typed ID already
     ''' exists.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnNew.Click
+    Private Sub btnNew_Click(sender As Object, e As EventArgs) Handles btnNew.Click
         TextBox1.Text = ""
         TextBox2.Text = ""
         TextBox3.Text = ""
@@ -177,7 +177,7 @@ Public Class f순찰자등록
 
             LoadReaderList()
 
-            Button1_Click(Nothing, System.EventArgs.Empty)
+            btnNew_Click(Nothing, System.EventArgs.Empty)
         End If
 
     End Sub
@@ -190,11 +190,11 @@ Public Class f순찰자등록
 
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim arrCustomMargin(1, 1) As String
+            Dim szCondition(1, 1) As String
             Dim szTitle As String = "순찰자 등록 정보"
             szTitle = GetReportTitle(szTitle)
             Dim frm As New frmExportExcel
-            frm.ExportToString(szTitle, arrCustomMargin, DataGridView1)
+            frm.ExportToString(szTitle, szCondition, DataGridView1)
             frm.ShowDialog()
         Catch ex As Exception
             MsgBox("엑셀저장 실패!!!" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "엑셀저장")
@@ -210,7 +210,7 @@ Public Class f순찰자등록
         RaiseEvent TabClose(Me.Title)
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         If pDeviceComm.IsDeviceConnect = True Then
 
             Button1.Text = " ID 받는중"

@@ -37,16 +37,16 @@ Public Class f순찰지점일괄등록
 
         '권한 여부
         If Not pUserGrant.Grant_Save Then
-            MsgBox("권한이 없습니다.", 48, "알림")
+            MsgBox("권한이 없습니다.", MsgBoxStyle.Exclamation, "알림")
             Exit Sub
         End If
 
         If DataGridView1.RowCount <= 0 Then
-            MsgBox("저장할 순찰지점이 없습니다.", 48, "순찰지점 저장")
+            MsgBox("저장할 순찰지점이 없습니다.", MsgBoxStyle.Exclamation, "순찰지점 저장")
             Exit Sub
         End If
 
-        If MsgBox("순찰지점을 저장하시겠습니까?", 36, "저장") <> MsgBoxResult.Yes Then
+        If MsgBox("순찰지점을 저장하시겠습니까?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "저장") <> MsgBoxResult.Yes Then
             Exit Sub
         End If
 
@@ -55,14 +55,14 @@ Public Class f순찰지점일괄등록
             ' Val reads leading digits only, so "3a" passes as 3, while a blank or non-numeric
             ' cell gives 0 and is rejected.
             If CInt(Val(cRow.Cells("순찰순번").Value & "")) <= 0 Then
-                MsgBox("순찰순번 항목을 입력하세요.", 48, "알림")
+                MsgBox("순찰순번 항목을 입력하세요.", MsgBoxStyle.Exclamation, "알림")
                 DataGridView1.CurrentCell = cRow.Cells("순찰순번")
                 Exit Sub
             End If
             ' Appending "" turns an untouched cell's Nothing into an empty string, so it counts as
             ' blank.
             If cRow.Cells("순찰지점명").Value & "" = "" Then
-                MsgBox("순찰지정을 입력하세요.", 48, "알림")
+                MsgBox("순찰지정을 입력하세요.", MsgBoxStyle.Exclamation, "알림")
                 DataGridView1.CurrentCell = cRow.Cells("순찰지점명")
                 Exit Sub
             End If
@@ -103,7 +103,7 @@ Public Class f순찰지점일괄등록
         End Using
 
         bUpdate = True
-        MsgBox("순찰지점 등록을 완료했습니다.", 64, "순찰지점 저장")
+        MsgBox("순찰지점 등록을 완료했습니다.", MsgBoxStyle.Information, "순찰지점 저장")
 
         Me.Close()
     End Sub
@@ -121,19 +121,19 @@ Public Class f순찰지점일괄등록
             Dim cArr As ArrayList = pDeviceComm.태그수신(True)
             If cArr.Count > 0 Then
                 Dim cHash As New Hashtable
-                For Each [cStr] As String In cArr
+                For Each szEntry As String In cArr
                     ' Each entry is "date|tag ID"; an entry without "|" throws when reading
                     ' cList(1).
-                    Dim cList() As String = [cStr].Split("|")
-                    Dim D As String = cList(0)
-                    Dim N As String = cList(1)
+                    Dim cList() As String = szEntry.Split("|")
+                    Dim szRecvDate As String = cList(0)
+                    Dim szTagID As String = cList(1)
                     ' A missing key returns Nothing, which equals 0, so only the first copy of an
                     ' ID in this batch gets a row. Rows added by an earlier click are not checked.
-                    If cHash(N) = 0 Then
-                        cHash(N) = 1
+                    If cHash(szTagID) = 0 Then
+                        cHash(szTagID) = 1
                         Dim nAddRowIndex As Integer = DataGridView1.Rows.Add()
-                        DataGridView1.Rows(nAddRowIndex).Cells("순찰지점ID").Value = N
-                        DataGridView1.Rows(nAddRowIndex).Cells("수신일자").Value = D
+                        DataGridView1.Rows(nAddRowIndex).Cells("순찰지점ID").Value = szTagID
+                        DataGridView1.Rows(nAddRowIndex).Cells("수신일자").Value = szRecvDate
                         ' Date and ID are locked so the user edits only order and name.
                         DataGridView1.Rows(nAddRowIndex).Cells("수신일자").ReadOnly = True
                         DataGridView1.Rows(nAddRowIndex).Cells("순찰지점ID").ReadOnly = True
