@@ -175,20 +175,20 @@ Public Class frmExportExcel
         Me.Enabled = False
         Me.Cursor = Cursors.WaitCursor
 
-        Dim szArrayData = ""
+        Dim szChkItem = ""
         ' Unchecked columns are hidden on the caller's grid because every export method writes
         ' only Visible columns. They are shown again once the export returns.
         For Each ctl As Object In Me.FlowLayoutPanel1.Controls
             If TypeOf ctl Is clsExportCheckBox Then
                 Dim chk = CType(ctl, clsExportCheckBox)
                 If chk.Checked = True Then
-                    If szArrayData.Length > 0 Then
-                        szArrayData += "|"
+                    If szChkItem.Length > 0 Then
+                        szChkItem += "|"
                     End If
 
                     ' Names are joined in panel order, which is grid column order, e.g.
                     ' "CODE|NAME|QTY". A name containing "|" would come back as two entries.
-                    szArrayData += chk.ColumnName
+                    szChkItem += chk.ColumnName
                 Else
                     Dim szCtlNM As String = chk.ColumnName
                     ' The column is looked up by Name, so column names must be unique.
@@ -198,7 +198,7 @@ Public Class frmExportExcel
         Next
 
         ' The choice is saved before the export runs, so it is kept even if the export fails.
-        Me.SetConfigValue("EXCELEXPORT", Me.m_szTitle, szArrayData)
+        Me.SetConfigValue("EXCELEXPORT", Me.m_szTitle, szChkItem)
 
         ' Mode 0 means no Export* method was called, and nothing is written.
         Select Case Me.nExportMode
@@ -306,11 +306,11 @@ Public Class frmExportExcel
             Next
 
             ' The title font is twice this size; subtitles, headers and data use it as is.
-            Dim m_FontSize As Integer = 220
+            Dim nFontSize As Integer = 220
             Dim colorstyle As RangeStyle = format.RangeStyle
             colorstyle.FontName = "맑은 고딕"
             colorstyle.FontBold = True
-            colorstyle.FontSize = CInt(m_FontSize * 2)
+            colorstyle.FontSize = nFontSize * 2
             ' Alignment codes follow the mapping in the data loop: 1 is left, 2 is center and 3 is
             ' right.
             colorstyle.HorizontalAlignment = 2
@@ -328,7 +328,7 @@ Public Class frmExportExcel
                     colorstyle = format.RangeStyle
                     colorstyle.FontName = "맑은 고딕"
                     colorstyle.FontBold = True
-                    colorstyle.FontSize = CInt(m_FontSize)
+                    colorstyle.FontSize = nFontSize
                     colorstyle.HorizontalAlignment = 2
                     colorstyle.VerticalAlignment = 1
                     colorstyle.MergeCells = True
@@ -375,7 +375,7 @@ Public Class frmExportExcel
 
             titlestyle.FontName = "맑은 고딕"
             titlestyle.FontBold = True
-            titlestyle.FontSize = m_FontSize
+            titlestyle.FontSize = nFontSize
             titlestyle.TopBorder = 2
             titlestyle.LeftBorder = 2
             titlestyle.RightBorder = 2
@@ -399,7 +399,7 @@ Public Class frmExportExcel
             Dim datastyle As RangeStyle = format.RangeStyle
 
             datastyle.FontName = "맑은 고딕"
-            datastyle.FontSize = m_FontSize
+            datastyle.FontSize = nFontSize
             datastyle.TopBorder = 2
             datastyle.LeftBorder = 1
             datastyle.RightBorder = 1
@@ -417,7 +417,6 @@ Public Class frmExportExcel
 
             ' An error in any row ends the data loop, but the rows written so far are still saved.
             Try
-                Dim nAligmnet As Integer = gridData.DefaultCellStyle.Alignment
                 For Each row As DataGridViewRow In gridData.Rows
                     If row.IsNewRow Then
                         Continue For
@@ -522,11 +521,11 @@ Public Class frmExportExcel
                 End If
             Next
 
-            Dim m_FontSize As Integer = 220
+            Dim nFontSize As Integer = 220
             Dim colorstyle As RangeStyle = format.RangeStyle
             colorstyle.FontName = "맑은 고딕"
             colorstyle.FontBold = True
-            colorstyle.FontSize = CInt(m_FontSize * 2)
+            colorstyle.FontSize = nFontSize * 2
             colorstyle.HorizontalAlignment = 2
             colorstyle.VerticalAlignment = 1
             colorstyle.MergeCells = True
@@ -542,7 +541,7 @@ Public Class frmExportExcel
                 colorstyle = format.RangeStyle
                 colorstyle.FontName = "맑은 고딕"
                 colorstyle.FontBold = True
-                colorstyle.FontSize = CInt(m_FontSize)
+                colorstyle.FontSize = nFontSize
                 colorstyle.HorizontalAlignment = 2
                 colorstyle.VerticalAlignment = 1
                 colorstyle.MergeCells = True
@@ -585,7 +584,7 @@ Public Class frmExportExcel
 
             titlestyle.FontName = "맑은 고딕"
             titlestyle.FontBold = True
-            titlestyle.FontSize = m_FontSize
+            titlestyle.FontSize = nFontSize
             titlestyle.TopBorder = 2
             titlestyle.LeftBorder = 2
             titlestyle.RightBorder = 2
@@ -609,7 +608,7 @@ Public Class frmExportExcel
             Dim datastyle As RangeStyle = format.RangeStyle
 
             datastyle.FontName = "맑은 고딕"
-            datastyle.FontSize = m_FontSize
+            datastyle.FontSize = nFontSize
             datastyle.TopBorder = 2
             datastyle.LeftBorder = 1
             datastyle.RightBorder = 1
@@ -629,7 +628,6 @@ Public Class frmExportExcel
 
             Try
 
-                Dim nAligmnet As Integer = gridData.DefaultCellStyle.Alignment
                 For Each row As DataGridViewRow In gridData.Rows
                     If row.IsNewRow Then
                         Continue For
@@ -684,9 +682,7 @@ Public Class frmExportExcel
 
                                     pExcel.setText(nRow + j, colCnt, If(szArray(j), ""))
 
-                                    Dim nR As Integer = nRow + j
-                                    Dim nC As Integer = colCnt
-                                    pExcel.setSelection(nR, nC, nR, nC)
+                                    pExcel.setSelection(nRow + j, colCnt, nRow + j, colCnt)
                                     If j > 0 Then
                                         datastyle.TopBorder = 1
                                     End If
@@ -731,8 +727,7 @@ Public Class frmExportExcel
     End Sub
 
     ''' <summary>
-    ''' This mode has no title or subtitle rows and sets no sheet name. Here titlestyle serves as
-    ''' the data cell style.
+    ''' This mode has no title or subtitle rows and sets no sheet name.
     ''' </summary>
     Public Sub OnExportDataOnlyString(ByVal szTitle As String, gridData As DataGridView, ByVal szSaveFileName As String)
 
@@ -761,7 +756,7 @@ Public Class frmExportExcel
                 End If
             Next
 
-            Dim m_FontSize As Integer = 220
+            Dim nFontSize As Integer = 220
 
             Dim colCnt As Integer = 0
 
@@ -776,23 +771,23 @@ Public Class frmExportExcel
             Next
 
             format.Type = 1
-            Dim titlestyle As RangeStyle = format.RangeStyle
+            Dim datastyle As RangeStyle = format.RangeStyle
 
-            titlestyle.FontName = "맑은 고딕"
-            titlestyle.FontSize = m_FontSize
-            titlestyle.TopBorder = 2
-            titlestyle.LeftBorder = 1
-            titlestyle.RightBorder = 1
-            titlestyle.BottomBorder = 1
+            datastyle.FontName = "맑은 고딕"
+            datastyle.FontSize = nFontSize
+            datastyle.TopBorder = 2
+            datastyle.LeftBorder = 1
+            datastyle.RightBorder = 1
+            datastyle.BottomBorder = 1
 
-            titlestyle.HorizontalInsideBorder = 1
-            titlestyle.VerticalInsideBorder = 1
+            datastyle.HorizontalInsideBorder = 1
+            datastyle.VerticalInsideBorder = 1
 
 
-            titlestyle.HorizontalAlignment = 2
-            titlestyle.VerticalAlignment = 1
+            datastyle.HorizontalAlignment = 2
+            datastyle.VerticalAlignment = 1
 
-            titlestyle.CustomFormat = "@"
+            datastyle.CustomFormat = "@"
 
 
             '>
@@ -800,7 +795,6 @@ Public Class frmExportExcel
 
 
             Try
-                Dim nAligmnet As Integer = gridData.DefaultCellStyle.Alignment
                 For Each row As DataGridViewRow In gridData.Rows
                     If row.IsNewRow Then
                         Continue For
@@ -811,26 +805,26 @@ Public Class frmExportExcel
                         If gridData.Columns(i).Visible = True Then
                             pExcel.setText(nRow, colCnt, row.Cells(i).Value & "")
                             If gridData.Columns(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft Then
-                                titlestyle.HorizontalAlignment = 1
+                                datastyle.HorizontalAlignment = 1
                             ElseIf gridData.Columns(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter Then
-                                titlestyle.HorizontalAlignment = 2
+                                datastyle.HorizontalAlignment = 2
                             ElseIf gridData.Columns(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight Then
-                                titlestyle.HorizontalAlignment = 3
+                                datastyle.HorizontalAlignment = 3
                             Else
                                 If gridData.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft Then
-                                    titlestyle.HorizontalAlignment = 1
+                                    datastyle.HorizontalAlignment = 1
                                 ElseIf gridData.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter Then
-                                    titlestyle.HorizontalAlignment = 2
+                                    datastyle.HorizontalAlignment = 2
                                 ElseIf gridData.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight Then
-                                    titlestyle.HorizontalAlignment = 3
+                                    datastyle.HorizontalAlignment = 3
                                 Else
-                                    titlestyle.HorizontalAlignment = 1
+                                    datastyle.HorizontalAlignment = 1
                                 End If
                             End If
 
                             pExcel.setSelection(nRow, colCnt, nRow, colCnt)
 
-                            pExcel.setRangeStyle(titlestyle)
+                            pExcel.setRangeStyle(datastyle)
 
                             colCnt = colCnt + 1
                         End If
@@ -841,7 +835,7 @@ Public Class frmExportExcel
                     Application.DoEvents()
 
                     ' As in the main export, only the first data row gets top border 2.
-                    titlestyle.TopBorder = 1
+                    datastyle.TopBorder = 1
 
                 Next
 
@@ -869,7 +863,7 @@ Public Class frmExportExcel
     End Sub
 
 
-    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 End Class

@@ -133,18 +133,18 @@ Public Class f기간별미순찰보고서
         Cursor = Cursors.WaitCursor
 
         Dim frm As frmExportExcel
-        Dim szPeriod As String = "기간별 미순찰보고서"
+        Dim szTitle As String = "기간별 미순찰보고서"
 
         ' Upper bounds 1 and 2 make this a 2 x 3 array. Only row 0, cells 0 and 1, are filled.
-        Dim szColName(1, 2) As String
+        Dim szCondition(1, 2) As String
 
-        szColName(0, 0) = "순찰기간 : "
-        szColName(0, 1) = String.Format("{0} - {1}", Format(Me.DateTimePicker5.Value, "yyyy년 MM월 dd일"), Format(Me.DateTimePicker6.Value, "yyyy년 MM월 dd일"))
+        szCondition(0, 0) = "순찰기간 : "
+        szCondition(0, 1) = String.Format("{0} - {1}", Format(Me.DateTimePicker5.Value, "yyyy년 MM월 dd일"), Format(Me.DateTimePicker6.Value, "yyyy년 MM월 dd일"))
 
-        szPeriod = GetReportTitle(szPeriod)
+        szTitle = GetReportTitle(szTitle)
 
         frm = New frmExportExcel()
-        frm.ExportToString(szPeriod, szColName, DataGridView2)
+        frm.ExportToString(szTitle, szCondition, DataGridView2)
         frm.ShowDialog()
 
         ' ShowDialog blocks, so the wait cursor remains until the export dialog is closed.
@@ -170,9 +170,8 @@ Public Class f기간별미순찰보고서
         Dim nCnt As Integer
         Dim szConfirm() As String
         Dim frm As f출력미리보기
-        Dim szSearchPeriod As String
         Dim szOther As String
-        Dim nLangCnt As Integer
+        Dim nIndex As Integer
         Dim nReportForm As Integer
 
         Con = New MSACCESS(DB_FILE, "patrol4580")
@@ -186,10 +185,10 @@ Public Class f기간별미순찰보고서
         ' szConfirm(n).
         ReDim szConfirm(4)
 
-        For nLangCnt = 1 To 4
-            szQuery = String.Format("SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'CONFIRM_TITLE_{0}'", nLangCnt)
+        For nIndex = 1 To 4
+            szQuery = String.Format("SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'CONFIRM_TITLE_{0}'", nIndex)
 
-            szConfirm(nLangCnt) = "" & Con.GetDataValue(szQuery, 0) & ""
+            szConfirm(nIndex) = "" & Con.GetDataValue(szQuery, 0) & ""
         Next
 
         szQuery = "SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'REPORT_FORM'"
@@ -207,8 +206,8 @@ Public Class f기간별미순찰보고서
             dt = New DataTable()
 
             ' The table takes the grid's column names, so cell values are copied across by name.
-            For nLangCnt = 0 To DataGridView2.ColumnCount - 1
-                dt.Columns.Add(DataGridView2.Columns(nLangCnt).Name)
+            For nIndex = 0 To DataGridView2.ColumnCount - 1
+                dt.Columns.Add(DataGridView2.Columns(nIndex).Name)
             Next
 
             ' AllowUserToAddRows is False, so no blank new-row line is copied into the report.
@@ -217,8 +216,8 @@ Public Class f기간별미순찰보고서
 
                 drow = dt.NewRow
 
-                For nLangCnt = 0 To DataGridView2.ColumnCount - 1
-                    Dim szColName As String = DataGridView2.Columns(nLangCnt).Name
+                For nIndex = 0 To DataGridView2.ColumnCount - 1
+                    Dim szColName As String = DataGridView2.Columns(nIndex).Name
 
                     drow(szColName) = row.Cells(szColName).Value
                 Next
@@ -292,9 +291,8 @@ Public Class f기간별미순찰보고서
 
             szOther = ""
 
-            szSearchPeriod = "미순찰지점"
 
-            rpt.tbCond1.Value = szSearchPeriod
+            rpt.tbCond1.Value = "미순찰지점"
             rpt.tbCond2.Value = String.Format("{0} - {1}", Format(Me.DateTimePicker5.Value, "yyyy-MM-dd"), Format(Me.DateTimePicker6.Value, "yyyy-MM-dd"))
             rpt.tbCond3.Value = Format(Now, "yyyy-MM-dd")
             ' The count is the number of grid rows, that is, the points listed as unvisited.
@@ -315,8 +313,8 @@ Public Class f기간별미순찰보고서
 
             dt = New DataTable()
 
-            For nLangCnt = 0 To DataGridView2.ColumnCount - 1
-                dt.Columns.Add(DataGridView2.Columns(nLangCnt).Name)
+            For nIndex = 0 To DataGridView2.ColumnCount - 1
+                dt.Columns.Add(DataGridView2.Columns(nIndex).Name)
             Next
 
             For Each row As DataGridViewRow In DataGridView2.Rows
@@ -324,8 +322,8 @@ Public Class f기간별미순찰보고서
 
                 drow = dt.NewRow
 
-                For nLangCnt = 0 To DataGridView2.ColumnCount - 1
-                    Dim szColName As String = DataGridView2.Columns(nLangCnt).Name
+                For nIndex = 0 To DataGridView2.ColumnCount - 1
+                    Dim szColName As String = DataGridView2.Columns(nIndex).Name
 
                     drow(szColName) = row.Cells(szColName).Value
                 Next
@@ -395,9 +393,8 @@ Public Class f기간별미순찰보고서
 
             szOther = ""
 
-            szSearchPeriod = "미순찰지점"
 
-            rpt.tbCond1.Value = szSearchPeriod
+            rpt.tbCond1.Value = "미순찰지점"
             rpt.tbCond2.Value = String.Format("{0} - {1}", Format(Me.DateTimePicker5.Value, "yyyy-MM-dd"), Format(Me.DateTimePicker6.Value, "yyyy-MM-dd"))
             rpt.tbCond3.Value = Format(Now, "yyyy-MM-dd")
             rpt.tbCond4.Value = String.Format("{0}건", DataGridView2.RowCount)

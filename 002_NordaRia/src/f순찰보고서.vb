@@ -11,11 +11,11 @@ Public Class f순찰보고서
 
     '폼의 로드
     Private Sub f순찰보고서_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        ' InitControl1 and every later branch pick the report kind by comparing Text to four exact
+        ' InitControl and every later branch pick the report kind by comparing Text to four exact
         ' strings, so Text must be set from Title first.
         Text = Title
 
-        Call InitControl1()
+        Call InitControl()
 
         '각종 버튼 사용불가
         btnExcel.Enabled = False
@@ -25,7 +25,7 @@ Public Class f순찰보고서
     End Sub
 
     '화면 초기화
-    Private Sub InitControl1()
+    Private Sub InitControl()
 
 
         Dim msDb As New MSACCESS(DB_FILE, "DB_PASSWORD_PLACEHOLDER")        'MSAccess DB 인스턴스 생성
@@ -137,7 +137,7 @@ Public Class f순찰보고서
         '콤보박스 조건
         If ComboBox1.SelectedIndex > 0 Then
             ' Each filter column must hold the same text as the list loaded for this kind in
-            ' InitControl1, since matching is by name. Quotes are doubled for the Access string
+            ' InitControl, since matching is by name. Quotes are doubled for the Access string
             ' literal, e.g. O'Neil becomes O''Neil.
             If Text = "순찰자별 순찰보고서" Then
                 sQuery = sQuery & String.Format(" AND EMP_NM = '{0}' ", CStr(ComboBox1.SelectedItem & "").Replace("'", "''"))
@@ -260,13 +260,13 @@ Public Class f순찰보고서
 
                 '수정했던 줄을 찾아서 이동한다.
                 For Each row As DataGridViewRow In DataGridView1.Rows
-                    Dim test As String = row.Cells("순찰일자").Value & ""
-                    Dim test2 As String = row.Cells("순찰시간").Value & ""
-                    test = test.Replace("-", "")
-                    test2 = test2.Replace(":", "")
+                    Dim szRowDate As String = row.Cells("순찰일자").Value & ""
+                    Dim szRowTime As String = row.Cells("순찰시간").Value & ""
+                    szRowDate = szRowDate.Replace("-", "")
+                    szRowTime = szRowTime.Replace(":", "")
                     ' The first row with the same date, time and device is chosen, so among
                     ' duplicates the earliest in grid order wins.
-                    If szDate = test And szTime = test2 And szDevice = row.Cells("CRD_RDR").Value & "" Then
+                    If szDate = szRowDate And szTime = szRowTime And szDevice = row.Cells("CRD_RDR").Value & "" Then
                         ' Cell 0 is the visible No column. Setting CurrentCell selects the row and
                         ' scrolls it into view.
                         DataGridView1.CurrentCell = row.Cells(0)
@@ -397,11 +397,11 @@ Public Class f순찰보고서
                     ' come first.
                     rpt.tbTitle.Value = GetReportTitle(rpt.tbTitle.Value)
 
-                    Dim advInstance = New Telerik.Reporting.InstanceReportSource
+                    Dim reportSource = New Telerik.Reporting.InstanceReportSource
 
-                    advInstance.ReportDocument = rpt
+                    reportSource.ReportDocument = rpt
 
-                    oReport.ReportViewer1.ReportSource = advInstance
+                    oReport.ReportViewer1.ReportSource = reportSource
 
                     '기기별순찰보고서2단
                 Else
@@ -477,11 +477,11 @@ Public Class f순찰보고서
                     rpt.tbCond4.Value = String.Format("{0}건", DataGridView1.RowCount)
                     rpt.tbTitle.Value = GetReportTitle(rpt.tbTitle.Value)
 
-                    Dim advInstance = New Telerik.Reporting.InstanceReportSource
+                    Dim reportSource = New Telerik.Reporting.InstanceReportSource
 
-                    advInstance.ReportDocument = rpt
+                    reportSource.ReportDocument = rpt
 
-                    oReport.ReportViewer1.ReportSource = advInstance
+                    oReport.ReportViewer1.ReportSource = reportSource
                 End If
 
             Else
@@ -560,11 +560,11 @@ Public Class f순찰보고서
                     rpt.tbCond4.Value = String.Format("{0}건", DataGridView1.RowCount)
                     rpt.tbTitle.Value = GetReportTitle(rpt.tbTitle.Value)
 
-                    Dim advInstance = New Telerik.Reporting.InstanceReportSource
+                    Dim reportSource = New Telerik.Reporting.InstanceReportSource
 
-                    advInstance.ReportDocument = rpt
+                    reportSource.ReportDocument = rpt
 
-                    oReport.ReportViewer1.ReportSource = advInstance
+                    oReport.ReportViewer1.ReportSource = reportSource
 
                     '순찰기록2단
                 Else
@@ -641,11 +641,11 @@ Public Class f순찰보고서
                     rpt.tbCond4.Value = String.Format("{0}건", DataGridView1.RowCount)
                     rpt.tbTitle.Value = GetReportTitle(rpt.tbTitle.Value)
 
-                    Dim advInstance = New Telerik.Reporting.InstanceReportSource
+                    Dim reportSource = New Telerik.Reporting.InstanceReportSource
 
-                    advInstance.ReportDocument = rpt
+                    reportSource.ReportDocument = rpt
 
-                    oReport.ReportViewer1.ReportSource = advInstance
+                    oReport.ReportViewer1.ReportSource = reportSource
                 End If
 
             End If
@@ -734,11 +734,11 @@ Public Class f순찰보고서
                 rpt.DataSource = DataGridView1.DataSource
 
 
-                Dim advInstance = New Telerik.Reporting.InstanceReportSource
+                Dim reportSource = New Telerik.Reporting.InstanceReportSource
 
-                advInstance.ReportDocument = rpt
+                reportSource.ReportDocument = rpt
 
-                oReport.ReportViewer1.ReportSource = advInstance
+                oReport.ReportViewer1.ReportSource = reportSource
 
                 '순찰기록2단
             Else
@@ -821,11 +821,11 @@ Public Class f순찰보고서
                 rpt.DataSource = DataGridView1.DataSource
 
 
-                Dim advInstance = New Telerik.Reporting.InstanceReportSource
+                Dim reportSource = New Telerik.Reporting.InstanceReportSource
 
-                advInstance.ReportDocument = rpt
+                reportSource.ReportDocument = rpt
 
-                oReport.ReportViewer1.ReportSource = advInstance
+                oReport.ReportViewer1.ReportSource = reportSource
             End If
         End If
 

@@ -65,18 +65,18 @@ Public Class f시간별순찰보고서
                                 "GROUP BY PT_NO, RDR_NM, PHOUR ORDER BY PT_NO, RDR_NM, PHOUR",
                                 Format(DateTimePicker5.Value, "yyyyMMdd"),
                                 Format(DateTimePicker6.Value, "yyyyMMdd"))
-        Dim oDR As String = ""
+        Dim errDetail As String = ""
         Dim err As String = ""
 
         ' The ORDER BY keeps all hours of one point next to each other. The loop relies on this,
         ' because it starts a new grid row only when the point name changes.
-        Using dt As DataTable = ms.GetDataTable(sql, err, oDR)
+        Using dt As DataTable = ms.GetDataTable(sql, err, errDetail)
             ' A failed query (a locked or missing database) is told, not shown as an empty report.
             If err <> "" Then
                 MsgBox(err, MsgBoxStyle.Exclamation, "알림")
                 Exit Sub
             End If
-            Dim nopoint As String = ""
+            Dim lastPoint As String = ""
             Dim ridx As Integer = 0
             For Each dr As DataRow In dt.Rows
                 ' A null field becomes an empty string through & "", and Val gives 0 for it. For
@@ -91,10 +91,10 @@ Public Class f시간별순찰보고서
 
                 ' Rows are keyed by point name alone. Consecutive query rows with the same name
                 ' fill the same grid row.
-                If nopoint <> point Then
+                If lastPoint <> point Then
                     ridx = DataGridView2.Rows.Add()
                     DataGridView2.Rows(ridx).Cells(0).Value = point
-                    nopoint = point
+                    lastPoint = point
                 End If
 
                 ' The hour must be 0 to 23 so that hour + 1 stays within the 24 hour columns. For
@@ -196,7 +196,7 @@ Public Class f시간별순찰보고서
         sql = "SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'REPORT_FORM'"
         Dim report_form As Integer = Val(MS.GetDataValue(sql) & "")
 
-        Dim rpt As New f출력미리보기
+        Dim fPreview As New f출력미리보기
         ' Only the value 1 selects layout F1. Any other value, including a missing one, selects
         ' F2. The two branches repeat the same steps, so a change to one must be made in both.
         If report_form = 1 Then
@@ -298,7 +298,7 @@ Public Class f시간별순찰보고서
             Dim instanceReportSource As New Telerik.Reporting.InstanceReportSource()
             instanceReportSource.ReportDocument = report
 
-            rpt.ReportViewer1.ReportSource = instanceReportSource
+            fPreview.ReportViewer1.ReportSource = instanceReportSource
 
         Else
             Dim report = New rpt시간별순찰기록_F2()
@@ -390,7 +390,7 @@ Public Class f시간별순찰보고서
             Dim instanceReportSource As New Telerik.Reporting.InstanceReportSource()
             instanceReportSource.ReportDocument = report
 
-            rpt.ReportViewer1.ReportSource = instanceReportSource
+            fPreview.ReportViewer1.ReportSource = instanceReportSource
         End If
 
 
@@ -398,7 +398,7 @@ Public Class f시간별순찰보고서
 
         ' The cursor is reset before ShowDialog, because ShowDialog does not return until the
         ' preview is closed.
-        rpt.ShowDialog()
+        fPreview.ShowDialog()
     End Sub
 
     ''' <summary>

@@ -177,7 +177,7 @@ Public Class f일자별미순찰보고서
         ' (Val gives 0), selects F2.
         nReportForm = Val(msAccess.GetDataValue(szSQL) & "")
 
-        Dim frm출력미리보기f2 As New f출력미리보기
+        Dim fPreview As New f출력미리보기
         If nReportForm = 1 Then
             Dim rpt As New rpt일자별미순찰기록_F1
 
@@ -270,7 +270,7 @@ Public Class f일자별미순찰보고서
 
             Dim instanceReportSource = New Telerik.Reporting.InstanceReportSource()
             instanceReportSource.ReportDocument = rpt
-            frm출력미리보기f2.ReportViewer1.ReportSource = instanceReportSource
+            fPreview.ReportViewer1.ReportSource = instanceReportSource
         Else
             Dim rpt As New rpt일자별미순찰기록_F2
 
@@ -356,12 +356,12 @@ Public Class f일자별미순찰보고서
 
             Dim instanceReportSource = New Telerik.Reporting.InstanceReportSource()
             instanceReportSource.ReportDocument = rpt
-            frm출력미리보기f2.ReportViewer1.ReportSource = instanceReportSource
+            fPreview.ReportViewer1.ReportSource = instanceReportSource
         End If
         ' The cursor is restored before the modal preview opens, so it is not a wait cursor while
         ' the preview is open.
         Cursor = Cursors.Arrow
-        frm출력미리보기f2.ShowDialog()
+        fPreview.ShowDialog()
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click

@@ -27,16 +27,16 @@ Public Class f회차별순찰보고서
     Public Property Title() As String = ""
 
     Private Sub f회차별순찰보고서_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim sqlite3 As New CLibrary.MSACCESS(modVariant.DB_FILE, "DB_PASSWORD_PLACEHOLDER")
+        Dim msDb As New CLibrary.MSACCESS(modVariant.DB_FILE, "DB_PASSWORD_PLACEHOLDER")
         Dim szSql As String = ""
 
         ' 보고서 시간구간 구하기
         Dim szPrintStartTime, szPrintEndTime As String
         szSql = "SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'REPORT_TIME_START'"
-        szPrintStartTime = sqlite3.GetDataValue(szSql, 0, Nothing, Nothing) & ""
+        szPrintStartTime = msDb.GetDataValue(szSql, 0, Nothing, Nothing) & ""
 
         szSql = "SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'REPORT_TIME_END'"
-        szPrintEndTime = sqlite3.GetDataValue(szSql, 0, Nothing, Nothing) & ""
+        szPrintEndTime = msDb.GetDataValue(szSql, 0, Nothing, Nothing) & ""
 
         ' Only the time part of these pickers is used later, so the fixed date has no effect. The
         ' stored value must be a time that the string-to-Date conversion accepts.
@@ -51,9 +51,9 @@ Public Class f회차별순찰보고서
         szSql = "SELECT PT_NID, PT_NAME FROM TBPATROLMC ORDER BY PT_NID"
         ' This entry is checked by default, so the first search covers every reader.
         CheckBoxComboBox1.Items.Add("전체순찰리더기")
-        CType(CheckBoxComboBox1.CheckBoxItems("전체순찰리더기"), CheckBox).Checked = True
+        CheckBoxComboBox1.CheckBoxItems("전체순찰리더기").Checked = True
 
-        Using dt As DataTable = sqlite3.GetDataTable(szSql, Nothing, Nothing)
+        Using dt As DataTable = msDb.GetDataTable(szSql, Nothing, Nothing)
             For Each tr As DataRow In dt.Rows
                 CheckBoxComboBox1.Items.Add(String.Format("[{0}] {1}", tr(0), tr(1)))
             Next
@@ -99,11 +99,11 @@ Public Class f회차별순찰보고서
         ' Columns stay unsized while rows are added, and Fill is applied once after loading.
         DataGridView3.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
 
-        Dim sqlite3 As New CLibrary.MSACCESS(modVariant.DB_FILE, "DB_PASSWORD_PLACEHOLDER")
+        Dim msDb As New CLibrary.MSACCESS(modVariant.DB_FILE, "DB_PASSWORD_PLACEHOLDER")
         Dim szSql As String = ""
-        Dim szDbErrMsg As String = ""
+        Dim szErrDetail As String = ""
 
-        Dim szSearch As String = ""
+        Dim szErrMsg As String = ""
         Dim nCount As Integer = 0
 
         Dim alPatrolSchedule As New ArrayList
@@ -117,7 +117,7 @@ Public Class f회차별순찰보고서
 
         '순찰스케줄리스트 읽어오기
         szSql = "SELECT StartTime, EndTime FROM tbPatrolSchedule WHERE ScheduleUsed = 1 ORDER BY ScheduleNo"
-        Using dt As DataTable = sqlite3.GetDataTable(szSql, Nothing, Nothing)
+        Using dt As DataTable = msDb.GetDataTable(szSql, Nothing, Nothing)
             Dim dtTmp As DateTime = dtStart
 
             ' Each used schedule row becomes one dated window for every day from the start date. A
@@ -174,12 +174,12 @@ Public Class f회차별순찰보고서
                                                                                                                                                       Format(DateTimePicker9.Value, "yyyyMMdd"), Format(DateTimePicker10.Value, "HHmmss"))
 
         '순찰리더기 체크되어 있지 않으면 검색시 필터링 한다.
-        If CType(CheckBoxComboBox1.CheckBoxItems(1), CheckBox).Checked = False Then
+        If CheckBoxComboBox1.CheckBoxItems(1).Checked = False Then
             Dim szSearchList As String = ""
             ' Starts one past the all-readers entry checked above. A reader condition is added
             ' only when at least one reader is ticked. With none ticked, all readers are searched.
             For i = 2 To CheckBoxComboBox1.CheckBoxItems.Count - 1
-                If CType(CheckBoxComboBox1.CheckBoxItems(i), CheckBox).Checked Then
+                If CheckBoxComboBox1.CheckBoxItems(i).Checked Then
                     If szSearchList.Length > 0 Then szSearchList &= ", "
                     ' Takes the three characters after the opening bracket of "[id] name", so the
                     ' filter expects three-character reader IDs.
@@ -195,7 +195,7 @@ Public Class f회차별순찰보고서
         ' Rows for one checkpoint arrive together and in time order. Both the row grouping and the
         ' first-and-latest cell rule below depend on this ordering.
         szSql &= " ORDER BY TBPATROLPOINT.PT_NO, TBRCVDATA.RDR_NM, RCV_DT, RCV_TM"
-        Using dt As DataTable = sqlite3.GetDataTable(szSql, szSearch, szDbErrMsg)
+        Using dt As DataTable = msDb.GetDataTable(szSql, szErrMsg, szErrDetail)
             Dim szLastCaption As String = ""
             Dim nRow As Integer = 0
 
@@ -301,7 +301,7 @@ Public Class f회차별순찰보고서
 
         Cursor = Cursors.WaitCursor
 
-        Dim sqlite3 As New CLibrary.MSACCESS(modVariant.DB_FILE, "DB_PASSWORD_PLACEHOLDER")
+        Dim msDb As New CLibrary.MSACCESS(modVariant.DB_FILE, "DB_PASSWORD_PLACEHOLDER")
         Dim szSql As String
 
         ' 확인란 표시개수 구하기
@@ -309,7 +309,7 @@ Public Class f회차별순찰보고서
         szSql = "SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'CONFIRM_COUNT'"
         ' Val turns a missing or empty value into 0, which hides the sign-off table. Values other
         ' than 0, 2, 3 and 4 leave the table shown with all four boxes blank.
-        nConfirmCount = Val(sqlite3.GetDataValue(szSql, 0, Nothing, Nothing) & "")
+        nConfirmCount = Val(msDb.GetDataValue(szSql, 0, Nothing, Nothing) & "")
 
         ' 확인란 타이틀 읽기
         Dim szTitle(4) As String
@@ -317,14 +317,14 @@ Public Class f회차별순찰보고서
         ' Index 0 is unused, so CONFIRM_TITLE_n lands in szTitle(n).
         For i = 1 To 4
             szSql = String.Format("SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'CONFIRM_TITLE_{0}'", i)
-            szTitle(i) = sqlite3.GetDataValue(szSql, 0, Nothing, Nothing) & ""
+            szTitle(i) = msDb.GetDataValue(szSql, 0, Nothing, Nothing) & ""
         Next
 
         ' 보고서 양식구하기
         Dim nReportForm As Integer
         szSql = "SELECT CONFIGVALUE FROM TBCONFIG WHERE CONFIGID = 'REPORT_FORM'"
         ' Only 1 selects the F1 layout. Any other value, including a missing one, selects F2.
-        nReportForm = Val(sqlite3.GetDataValue(szSql, 0, Nothing, Nothing) & "")
+        nReportForm = Val(msDb.GetDataValue(szSql, 0, Nothing, Nothing) & "")
 
         Dim fPreview As New f출력미리보기
 
@@ -434,9 +434,9 @@ Public Class f회차별순찰보고서
 
             r.tbTitle.Value = GetReportTitle(r.tbTitle.Value)
 
-            Dim report1 As New Telerik.Reporting.InstanceReportSource()
-            report1.ReportDocument = r
-            fPreview.ReportViewer1.ReportSource = report1
+            Dim reportSource As New Telerik.Reporting.InstanceReportSource()
+            reportSource.ReportDocument = r
+            fPreview.ReportViewer1.ReportSource = reportSource
         Else
             Dim r As New rpt회차별순찰기록_F2
 
@@ -535,9 +535,9 @@ Public Class f회차별순찰보고서
 
             r.tbTitle.Value = GetReportTitle(r.tbTitle.Value)
 
-            Dim report1 As New Telerik.Reporting.InstanceReportSource()
-            report1.ReportDocument = r
-            fPreview.ReportViewer1.ReportSource = report1
+            Dim reportSource As New Telerik.Reporting.InstanceReportSource()
+            reportSource.ReportDocument = r
+            fPreview.ReportViewer1.ReportSource = reportSource
         End If
 
         Cursor = Cursors.Arrow
