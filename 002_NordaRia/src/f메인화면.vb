@@ -514,8 +514,8 @@ Public Class f메인화면
             End If
         Next
         If bExist = False Then
-            Dim tabTest As New TabPage
-            tabTest.Text = szTitle
+            Dim tabNew As New TabPage
+            tabNew.Text = szTitle
 
             If szTitle = "순찰리더기등록" Then
 
@@ -533,7 +533,7 @@ Public Class f메인화면
                 form순찰리더기등록.Visible = True
                 AddHandler form순찰리더기등록.TabClose, AddressOf OnTabClose
 
-                tabTest.Controls.Add(form순찰리더기등록)
+                tabNew.Controls.Add(form순찰리더기등록)
 
             ElseIf szTitle = "순찰자등록" Then
 
@@ -548,7 +548,7 @@ Public Class f메인화면
                 form순찰자등록.Visible = True
                 AddHandler form순찰자등록.TabClose, AddressOf OnTabClose
 
-                tabTest.Controls.Add(form순찰자등록)
+                tabNew.Controls.Add(form순찰자등록)
 
             ElseIf szTitle = "순찰지점등록" Then
 
@@ -563,7 +563,7 @@ Public Class f메인화면
                 form순찰지점등록.Visible = True
                 AddHandler form순찰지점등록.TabClose, AddressOf OnTabClose
 
-                tabTest.Controls.Add(form순찰지점등록)
+                tabNew.Controls.Add(form순찰지점등록)
 
             ElseIf szTitle = "순찰기록수집" Then
 
@@ -578,7 +578,7 @@ Public Class f메인화면
                 form순찰기록수집.Visible = True
                 AddHandler form순찰기록수집.TabClose, AddressOf OnTabClose
 
-                tabTest.Controls.Add(form순찰기록수집)
+                tabNew.Controls.Add(form순찰기록수집)
 
             ElseIf szTitle = "순찰기록검색" Then
 
@@ -591,7 +591,7 @@ Public Class f메인화면
                 form순찰기록조회.Visible = True
                 AddHandler form순찰기록조회.TabClose, AddressOf OnTabClose
 
-                tabTest.Controls.Add(form순찰기록조회)
+                tabNew.Controls.Add(form순찰기록조회)
 
             ElseIf szTitle = "회차별순찰기록" Then
 
@@ -604,7 +604,7 @@ Public Class f메인화면
                 form회차별순찰보고서.Visible = True
                 AddHandler form회차별순찰보고서.TabClose, AddressOf OnTabClose
 
-                tabTest.Controls.Add(form회차별순찰보고서)
+                tabNew.Controls.Add(form회차별순찰보고서)
 
             ElseIf szTitle = "시간별순찰기록" Then
 
@@ -617,7 +617,7 @@ Public Class f메인화면
                 form시간별순찰보고서.Visible = True
                 AddHandler form시간별순찰보고서.TabClose, AddressOf OnTabClose
 
-                tabTest.Controls.Add(form시간별순찰보고서)
+                tabNew.Controls.Add(form시간별순찰보고서)
             ElseIf szTitle = "일자별미순찰보고서" Then
 
                 Dim formTemp As f일자별미순찰보고서 = New f일자별미순찰보고서
@@ -629,7 +629,7 @@ Public Class f메인화면
                 formTemp.Visible = True
                 AddHandler formTemp.TabClose, AddressOf OnTabClose
 
-                tabTest.Controls.Add(formTemp)
+                tabNew.Controls.Add(formTemp)
             ElseIf szTitle = "기간별미순찰보고서" Then
 
                 Dim formTemp As f기간별미순찰보고서 = New f기간별미순찰보고서
@@ -641,7 +641,7 @@ Public Class f메인화면
                 formTemp.Visible = True
                 AddHandler formTemp.TabClose, AddressOf OnTabClose
 
-                tabTest.Controls.Add(formTemp)
+                tabNew.Controls.Add(formTemp)
             ElseIf szTitle = "순찰자별 순찰보고서" Then
 
                 ' The same form class serves four titles. Title equals the tab text that
@@ -655,7 +655,7 @@ Public Class f메인화면
                 formTemp.Visible = True
                 AddHandler formTemp.TabClose, AddressOf OnTabClose
 
-                tabTest.Controls.Add(formTemp)
+                tabNew.Controls.Add(formTemp)
             ElseIf szTitle = "기기별 순찰보고서" Then
                 Dim formTemp As New f순찰보고서
                 formTemp.Title = "기기별 순찰보고서"
@@ -666,7 +666,7 @@ Public Class f메인화면
                 formTemp.Visible = True
                 AddHandler formTemp.TabClose, AddressOf OnTabClose
 
-                tabTest.Controls.Add(formTemp)
+                tabNew.Controls.Add(formTemp)
             ElseIf szTitle = "기간별 순찰보고서" Then
                 Dim formTemp As New f순찰보고서
                 formTemp.Title = "기간별 순찰보고서"
@@ -677,7 +677,7 @@ Public Class f메인화면
                 formTemp.Visible = True
                 AddHandler formTemp.TabClose, AddressOf OnTabClose
 
-                tabTest.Controls.Add(formTemp)
+                tabNew.Controls.Add(formTemp)
             ElseIf szTitle = "기간별 이상상황 순찰보고서" Then
                 Dim formTemp As New f순찰보고서
                 formTemp.Title = "기간별 이상상황 순찰보고서"
@@ -688,11 +688,11 @@ Public Class f메인화면
                 formTemp.Visible = True
                 AddHandler formTemp.TabClose, AddressOf OnTabClose
 
-                tabTest.Controls.Add(formTemp)
+                tabNew.Controls.Add(formTemp)
             End If
 
-            VsTabControl1.TabPages.Add(tabTest)
-            VsTabControl1.SelectedTab = tabTest
+            VsTabControl1.TabPages.Add(tabNew)
+            VsTabControl1.SelectedTab = tabNew
         End If
 
     End Sub
