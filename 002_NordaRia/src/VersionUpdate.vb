@@ -56,7 +56,7 @@ Public Class VersionUpdate
         End Try
     End Sub
 
-    Private Sub frmUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub VersionUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         WriteVersionFile()
         Label3.Text = APPLICATIONVERSION
         Label4.Text = VersionCheck()

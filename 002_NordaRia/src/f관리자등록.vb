@@ -1,7 +1,7 @@
 Imports CLibrary
 
 Public Class f관리자등록
-    Private Sub f운영자설정_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub f관리자등록_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LoadUserList()
 
     End Sub

@@ -28,7 +28,7 @@ Public Class f데이터서버백업
     End Property
 
     Private szBackupPath As String = String.Format("{0}\Backup", My.Application.Info.DirectoryPath)
-    Private Sub f데이터백업_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub f데이터서버백업_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         IO.Directory.CreateDirectory(szBackupPath)
         Dim db As New CLibrary.MSACCESS(DB_FILE, "<DB_PASSWORD>")
         Dim szSQL As String = ""

@@ -859,8 +859,8 @@ Public Class f메인화면
 
     Private Sub 시스템설정ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 시스템설정ToolStripMenuItem1.Click
         '보고서 설정
-        Dim form관리자등록 As f보고서설정 = New f보고서설정
-        form관리자등록.ShowDialog()
+        Dim form보고서설정 As f보고서설정 = New f보고서설정
+        form보고서설정.ShowDialog()
     End Sub
 
     Private Sub 순찰이상상황등록ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 순찰이상상황등록ToolStripMenuItem.Click
@@ -1043,8 +1043,8 @@ Public Class f메인화면
     End Sub
 
     Private Sub 경로지정ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 경로지정ToolStripMenuItem.Click
-        Dim form자료복구 As f데이터베이스경로지정 = New f데이터베이스경로지정
-        form자료복구.ShowDialog()
+        Dim form데이터베이스경로지정 As f데이터베이스경로지정 = New f데이터베이스경로지정
+        form데이터베이스경로지정.ShowDialog()
     End Sub
     Public Sub OnRecvDeviceConnect(ByVal DeviceID As String)
         Call Me.ConnectStatus(1, DeviceID)

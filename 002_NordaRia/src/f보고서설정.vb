@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class f보고서설정
 
-    Private Sub f시스템설정_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub f보고서설정_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' This fires RadioButton1_CheckedChanged, so the title panel starts disabled; InitControl
         ' switches to direct input if any stored title matches a box.
         RadioButton1.Checked = True

@@ -38,7 +38,7 @@ Public Class f순찰기록수집
     ''' Removing the handler stops the main form's close event from calling Close on this form after
     ''' it has closed.
     ''' </summary>
-    Private Sub f순찰기록다운로드_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub f순찰기록수집_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         f메인화면.StatusText("")
         f메인화면.ShowLED(False)
         POLLINGMODE = 0
@@ -46,7 +46,7 @@ Public Class f순찰기록수집
         RemoveHandler f메인화면.evtFormClose, AddressOf OnEvtFormClose
     End Sub
 
-    Private Sub f순찰기록다운로드_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub f순찰기록수집_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AddHandler f메인화면.evtFormClose, AddressOf OnEvtFormClose
         InitPatrolSchedule()
 

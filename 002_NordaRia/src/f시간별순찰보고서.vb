@@ -12,7 +12,7 @@ Public Class f시간별순찰보고서
     ''' Export and print stay disabled until a search has filled the grid, because both read the
     ''' grid as it stands.
     ''' </summary>
-    Private Sub f순찰기록조회_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub f시간별순찰보고서_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         btnExcel.Enabled = False
         btnPrint.Enabled = False
     End Sub

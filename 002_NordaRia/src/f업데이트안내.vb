@@ -1,13 +1,13 @@
 Public Class f업데이트안내
 
-    Private Sub f업그레이드안내_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub f업데이트안내_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         InitControl()
 
 
     End Sub
 
-    Private Sub f업그레이드안내_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub f업데이트안내_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' The text box is anchored on all sides and grows with the form, so the button is kept 7
         ' pixels below it.
         Button1.Top = TextBox1.Top + TextBox1.Height + 7

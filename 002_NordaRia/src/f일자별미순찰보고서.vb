@@ -22,7 +22,7 @@ Public Class f일자별미순찰보고서
 
     Public Event TabClose(ByVal szButton As String)
 
-    Private Sub f미순찰보고서_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub f일자별미순찰보고서_Load(sender As Object, e As EventArgs) Handles Me.Load
         Call InitControl()
     End Sub
 

@@ -339,13 +339,13 @@ Public Class f회차별순찰보고서
                 dt.Columns.Add(DataGridView3.Columns(i).Name)
             Next
 
-            For Each grid As DataGridViewRow In DataGridView3.Rows
+            For Each gridRow As DataGridViewRow In DataGridView3.Rows
                 Dim dr As DataRow = dt.NewRow
 
                 For i = 0 To DataGridView3.ColumnCount - 1
                     Dim szColName As String = DataGridView3.Columns(i).Name
 
-                    dr(szColName) = grid.Cells(szColName).Value
+                    dr(szColName) = gridRow.Cells(szColName).Value
                 Next
 
                 dt.Rows.Add(dr)
@@ -446,13 +446,13 @@ Public Class f회차별순찰보고서
                 dt.Columns.Add(DataGridView3.Columns(i).Name)
             Next
 
-            For Each grid As DataGridViewRow In DataGridView3.Rows
+            For Each gridRow As DataGridViewRow In DataGridView3.Rows
                 Dim dr As DataRow = dt.NewRow
 
                 For i = 0 To DataGridView3.ColumnCount - 1
                     Dim szColName As String = DataGridView3.Columns(i).Name
 
-                    dr(szColName) = grid.Cells(szColName).Value
+                    dr(szColName) = gridRow.Cells(szColName).Value
                 Next
 
                 dt.Rows.Add(dr)
