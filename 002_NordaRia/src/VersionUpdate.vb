@@ -161,17 +161,17 @@ Public Class VersionUpdate
                         Dim sFileName As String = System.IO.Path.GetFileName(sFile)
                         If sFileName <> sZipFileName Then
                             Dim sTargetFile As String = String.Format("{0}\{1}", sApplicationDirectoryPath, sFileName)
+                            Dim sOldVersionFile As String = sTargetFile & "_OLDVERSIONFILE"
                             Try
                                 If System.IO.File.Exists(sTargetFile) Then
-                                    Dim sOldVersionFile As String = sTargetFile & "_OLDVERSIONFILE"
                                     System.IO.File.Move(sTargetFile, sOldVersionFile)
                                 End If
                                 System.IO.File.Move(sFile, sTargetFile)
                             Catch ex As Exception
                                 ' Not put in place: the old file goes back and the update is not
                                 ' reported as done.
-                                If Not System.IO.File.Exists(sTargetFile) AndAlso System.IO.File.Exists(sTargetFile & "_OLDVERSIONFILE") Then
-                                    System.IO.File.Move(sTargetFile & "_OLDVERSIONFILE", sTargetFile)
+                                If Not System.IO.File.Exists(sTargetFile) AndAlso System.IO.File.Exists(sOldVersionFile) Then
+                                    System.IO.File.Move(sOldVersionFile, sTargetFile)
                                 End If
                                 bRet = False
                             End Try
